@@ -1,0 +1,32 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class DetailsInfoPanelBase
+    Inherits CalibrationRecall4.InfoPanelBase
+
+    'InfoPanel overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the InfoPanel Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the InfoPanel Designer
+    'It can be modified using the InfoPanel Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SuspendLayout()
+        '
+        'DetailsInfoPanelBase
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.Name = "DetailsInfoPanelBase"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

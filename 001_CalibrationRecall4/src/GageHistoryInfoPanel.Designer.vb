@@ -1,0 +1,264 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class GageHistoryInfoPanel
+    Inherits CalibrationRecall4.ListInfoPanelBase
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu()
+        Me.MenuItem1 = New System.Windows.Forms.MenuItem()
+        Me.bsHistory = New System.Windows.Forms.BindingSource(Me.components)
+        Me.gridViewGageHistory = New System.Windows.Forms.DataGridView()
+        Me.PlainBindingNavigator1 = New CalibrationRecall4.PlainBindingNavigator()
+        Me.btnNewHistory = New System.Windows.Forms.ToolStripButton()
+        Me.btnEditHistory = New System.Windows.Forms.ToolStripButton()
+        Me.btnDeleteHistory = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveLastItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveNextItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMovePreviousItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveFirstItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnRefresh = New System.Windows.Forms.ToolStripButton()
+        Me.InfoPanelHeadingControl1 = New CalibrationRecall4.InfoPanelHeadingControl()
+        CType(Me.bsHistory, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gridViewGageHistory, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PlainBindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PlainBindingNavigator1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ContextMenu1
+        '
+        Me.ContextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1})
+        '
+        'MenuItem1
+        '
+        Me.MenuItem1.Index = 0
+        Me.MenuItem1.Text = "Delete Gage History"
+        '
+        'bsHistory
+        '
+        Me.bsHistory.DataMember = "Table"
+        '
+        'gridViewGageHistory
+        '
+        Me.gridViewGageHistory.AllowUserToAddRows = False
+        Me.gridViewGageHistory.AllowUserToDeleteRows = False
+        Me.gridViewGageHistory.AllowUserToOrderColumns = True
+        Me.gridViewGageHistory.AllowUserToResizeRows = False
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(220, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.gridViewGageHistory.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.gridViewGageHistory.AutoGenerateColumns = False
+        Me.gridViewGageHistory.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
+        Me.gridViewGageHistory.BackgroundColor = System.Drawing.Color.White
+        Me.gridViewGageHistory.BorderStyle = System.Windows.Forms.BorderStyle.None
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle2.BackColor = System.Drawing.SystemColors.Control
+        DataGridViewCellStyle2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.WindowText
+        DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.gridViewGageHistory.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.gridViewGageHistory.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.gridViewGageHistory.DataSource = Me.bsHistory
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
+        DataGridViewCellStyle3.ForeColor = System.Drawing.SystemColors.ControlText
+        DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.RoyalBlue
+        DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.gridViewGageHistory.DefaultCellStyle = DataGridViewCellStyle3
+        Me.gridViewGageHistory.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gridViewGageHistory.Location = New System.Drawing.Point(3, 60)
+        Me.gridViewGageHistory.Margin = New System.Windows.Forms.Padding(0)
+        Me.gridViewGageHistory.MultiSelect = False
+        Me.gridViewGageHistory.Name = "gridViewGageHistory"
+        Me.gridViewGageHistory.ReadOnly = True
+        Me.gridViewGageHistory.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.gridViewGageHistory.RowHeadersVisible = False
+        Me.gridViewGageHistory.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.gridViewGageHistory.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.gridViewGageHistory.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.gridViewGageHistory.Size = New System.Drawing.Size(586, 257)
+        Me.gridViewGageHistory.TabIndex = 9
+        '
+        'PlainBindingNavigator1
+        '
+        Me.PlainBindingNavigator1.AddNewItem = Nothing
+        Me.PlainBindingNavigator1.CountItem = Nothing
+        Me.PlainBindingNavigator1.DeleteItem = Nothing
+        Me.PlainBindingNavigator1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.PlainBindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnNewHistory, Me.btnEditHistory, Me.btnDeleteHistory, Me.BindingNavigatorMoveLastItem1, Me.BindingNavigatorMoveNextItem1, Me.BindingNavigatorMovePreviousItem1, Me.BindingNavigatorMoveFirstItem1, Me.BindingNavigatorSeparator3, Me.btnRefresh})
+        Me.PlainBindingNavigator1.Location = New System.Drawing.Point(3, 35)
+        Me.PlainBindingNavigator1.MoveFirstItem = Me.BindingNavigatorMoveFirstItem1
+        Me.PlainBindingNavigator1.MoveLastItem = Me.BindingNavigatorMoveLastItem1
+        Me.PlainBindingNavigator1.MoveNextItem = Me.BindingNavigatorMoveNextItem1
+        Me.PlainBindingNavigator1.MovePreviousItem = Me.BindingNavigatorMovePreviousItem1
+        Me.PlainBindingNavigator1.Name = "PlainBindingNavigator1"
+        Me.PlainBindingNavigator1.PositionItem = Nothing
+        Me.PlainBindingNavigator1.Size = New System.Drawing.Size(586, 25)
+        Me.PlainBindingNavigator1.TabIndex = 8
+        Me.PlainBindingNavigator1.Text = "History"
+        '
+        'btnNewHistory
+        '
+        Me.btnNewHistory.Image = My.Resources.Resources.Workgroup16
+        Me.btnNewHistory.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnNewHistory.Name = "btnNewHistory"
+        Me.btnNewHistory.Size = New System.Drawing.Size(122, 22)
+        Me.btnNewHistory.Tag = "t000324"
+        Me.btnNewHistory.Text = "Add History Event"
+        '
+        'btnEditHistory
+        '
+        Me.btnEditHistory.Image = My.Resources.Resources.Workgroup16
+        Me.btnEditHistory.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnEditHistory.Name = "btnEditHistory"
+        Me.btnEditHistory.Size = New System.Drawing.Size(120, 22)
+        Me.btnEditHistory.Tag = "t000414"
+        Me.btnEditHistory.Text = "Edit History Event"
+        '
+        'btnDeleteHistory
+        '
+        Me.btnDeleteHistory.Image = My.Resources.Resources.Delete
+        Me.btnDeleteHistory.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnDeleteHistory.Name = "btnDeleteHistory"
+        Me.btnDeleteHistory.Size = New System.Drawing.Size(111, 22)
+        Me.btnDeleteHistory.Tag = "t000415"
+        Me.btnDeleteHistory.Text = "Remove History"
+        '
+        'BindingNavigatorMoveLastItem1
+        '
+        Me.BindingNavigatorMoveLastItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveLastItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveLastItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveLastItem1.Image = My.Resources.Resources.Last
+        Me.BindingNavigatorMoveLastItem1.Name = "BindingNavigatorMoveLastItem1"
+        Me.BindingNavigatorMoveLastItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveLastItem1.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveLastItem1.Tag = ""
+        Me.BindingNavigatorMoveLastItem1.Text = ">|"
+        Me.BindingNavigatorMoveLastItem1.ToolTipText = "t000319"
+        '
+        'BindingNavigatorMoveNextItem1
+        '
+        Me.BindingNavigatorMoveNextItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveNextItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveNextItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveNextItem1.Image = My.Resources.Resources.NextRecord
+        Me.BindingNavigatorMoveNextItem1.Name = "BindingNavigatorMoveNextItem1"
+        Me.BindingNavigatorMoveNextItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveNextItem1.Size = New System.Drawing.Size(27, 22)
+        Me.BindingNavigatorMoveNextItem1.Tag = ""
+        Me.BindingNavigatorMoveNextItem1.Text = ">>"
+        Me.BindingNavigatorMoveNextItem1.ToolTipText = "t000318"
+        '
+        'BindingNavigatorMovePreviousItem1
+        '
+        Me.BindingNavigatorMovePreviousItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMovePreviousItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMovePreviousItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMovePreviousItem1.Image = My.Resources.Resources.Previous
+        Me.BindingNavigatorMovePreviousItem1.Name = "BindingNavigatorMovePreviousItem1"
+        Me.BindingNavigatorMovePreviousItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMovePreviousItem1.Size = New System.Drawing.Size(27, 22)
+        Me.BindingNavigatorMovePreviousItem1.Tag = ""
+        Me.BindingNavigatorMovePreviousItem1.Text = "<<"
+        Me.BindingNavigatorMovePreviousItem1.ToolTipText = "t000317"
+        '
+        'BindingNavigatorMoveFirstItem1
+        '
+        Me.BindingNavigatorMoveFirstItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveFirstItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveFirstItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveFirstItem1.Image = My.Resources.Resources.First
+        Me.BindingNavigatorMoveFirstItem1.Name = "BindingNavigatorMoveFirstItem1"
+        Me.BindingNavigatorMoveFirstItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveFirstItem1.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveFirstItem1.Tag = ""
+        Me.BindingNavigatorMoveFirstItem1.Text = "|<"
+        Me.BindingNavigatorMoveFirstItem1.ToolTipText = "t000316"
+        '
+        'BindingNavigatorSeparator3
+        '
+        Me.BindingNavigatorSeparator3.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorSeparator3.Name = "BindingNavigatorSeparator3"
+        Me.BindingNavigatorSeparator3.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnRefresh
+        '
+        Me.btnRefresh.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.btnRefresh.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnRefresh.Image = My.Resources.Resources.Refresh
+        Me.btnRefresh.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(23, 22)
+        Me.btnRefresh.Tag = "t000101"
+        Me.btnRefresh.Text = "Refresh"
+        '
+        'InfoPanelHeadingControl1
+        '
+        Me.InfoPanelHeadingControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.InfoPanelHeadingControl1.HeadingText = "Hisotry Veranstaltungen für Joe Blow"
+        Me.InfoPanelHeadingControl1.Location = New System.Drawing.Point(3, 3)
+        Me.InfoPanelHeadingControl1.Margin = New System.Windows.Forms.Padding(0)
+        Me.InfoPanelHeadingControl1.Name = "InfoPanelHeadingControl1"
+        Me.InfoPanelHeadingControl1.Size = New System.Drawing.Size(586, 32)
+        Me.InfoPanelHeadingControl1.TabIndex = 45
+        '
+        'GageHistoryInfoPanel
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScroll = True
+        Me.AutoSize = True
+        Me.Controls.Add(Me.gridViewGageHistory)
+        Me.Controls.Add(Me.PlainBindingNavigator1)
+        Me.Controls.Add(Me.InfoPanelHeadingControl1)
+        Me.Name = "GageHistoryInfoPanel"
+        Me.Padding = New System.Windows.Forms.Padding(3)
+        Me.Size = New System.Drawing.Size(592, 320)
+        CType(Me.bsHistory, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gridViewGageHistory, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PlainBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PlainBindingNavigator1.ResumeLayout(False)
+        Me.PlainBindingNavigator1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ContextMenu1 As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents btnNewHistory As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnEditHistory As System.Windows.Forms.ToolStripButton
+    Friend WithEvents bsHistory As System.Windows.Forms.BindingSource
+    Friend WithEvents gridViewGageHistory As System.Windows.Forms.DataGridView
+    Friend WithEvents InfoPanelHeadingControl1 As CalibrationRecall4.InfoPanelHeadingControl
+    Friend WithEvents BindingNavigatorMoveLastItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveNextItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMovePreviousItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveFirstItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlainBindingNavigator1 As CalibrationRecall4.PlainBindingNavigator
+    Friend WithEvents btnRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDeleteHistory As System.Windows.Forms.ToolStripButton
+
+End Class

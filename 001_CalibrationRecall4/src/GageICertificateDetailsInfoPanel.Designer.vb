@@ -1,0 +1,219 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class GageICertificateDetailsInfoPanel
+    Inherits CalibrationRecall4.DetailsInfoPanelBase
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.InfoPanelHeadingControl1 = New CalibrationRecall4.InfoPanelHeadingControl()
+        Me.SaveToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.PlainBindingNavigator1 = New CalibrationRecall4.PlainBindingNavigator()
+        Me.BindingNavigatorMoveLastItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveNextItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMovePreviousItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorMoveFirstItem1 = New System.Windows.Forms.ToolStripButton()
+        Me.BindingNavigatorSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.lblCertificateNotes = New System.Windows.Forms.Label()
+        Me.txtCertificateNotes = New System.Windows.Forms.TextBox()
+        Me.lblCertificateProcedure = New System.Windows.Forms.Label()
+        Me.txtCertificateProcedure = New System.Windows.Forms.TextBox()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        CType(Me.PlainBindingNavigator1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PlainBindingNavigator1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'InfoPanelHeadingControl1
+        '
+        Me.InfoPanelHeadingControl1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.InfoPanelHeadingControl1.HeadingText = "Instrument Zertifikat für Erika Beispiel"
+        Me.InfoPanelHeadingControl1.Location = New System.Drawing.Point(3, 3)
+        Me.InfoPanelHeadingControl1.Margin = New System.Windows.Forms.Padding(0)
+        Me.InfoPanelHeadingControl1.Name = "InfoPanelHeadingControl1"
+        Me.InfoPanelHeadingControl1.Size = New System.Drawing.Size(679, 32)
+        Me.InfoPanelHeadingControl1.TabIndex = 44
+        '
+        'SaveToolStripButton
+        '
+        Me.SaveToolStripButton.Image = My.Resources.Resources.Save
+        Me.SaveToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SaveToolStripButton.Name = "SaveToolStripButton"
+        Me.SaveToolStripButton.Size = New System.Drawing.Size(100, 22)
+        Me.SaveToolStripButton.Tag = "t000350" 'Save Changes
+        Me.SaveToolStripButton.Text = "Save Changes"
+        '
+        'PlainBindingNavigator1
+        '
+        Me.PlainBindingNavigator1.AddNewItem = Nothing
+        Me.PlainBindingNavigator1.CountItem = Nothing
+        Me.PlainBindingNavigator1.DeleteItem = Nothing
+        Me.PlainBindingNavigator1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
+        Me.PlainBindingNavigator1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.BindingNavigatorMoveLastItem1, Me.BindingNavigatorMoveNextItem1, Me.BindingNavigatorMovePreviousItem1, Me.BindingNavigatorMoveFirstItem1, Me.BindingNavigatorSeparator3})
+        Me.PlainBindingNavigator1.Location = New System.Drawing.Point(3, 35)
+        Me.PlainBindingNavigator1.MoveFirstItem = Me.BindingNavigatorMoveFirstItem1
+        Me.PlainBindingNavigator1.MoveLastItem = Me.BindingNavigatorMoveLastItem1
+        Me.PlainBindingNavigator1.MoveNextItem = Me.BindingNavigatorMoveNextItem1
+        Me.PlainBindingNavigator1.MovePreviousItem = Me.BindingNavigatorMovePreviousItem1
+        Me.PlainBindingNavigator1.Name = "PlainBindingNavigator1"
+        Me.PlainBindingNavigator1.PositionItem = Nothing
+        Me.PlainBindingNavigator1.Size = New System.Drawing.Size(679, 25)
+        Me.PlainBindingNavigator1.TabIndex = 47
+        Me.PlainBindingNavigator1.Text = "MyToolStrip1"
+        '
+        'BindingNavigatorMoveLastItem1
+        '
+        Me.BindingNavigatorMoveLastItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveLastItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveLastItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveLastItem1.Image = My.Resources.Resources.Last
+        Me.BindingNavigatorMoveLastItem1.Name = "BindingNavigatorMoveLastItem1"
+        Me.BindingNavigatorMoveLastItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveLastItem1.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveLastItem1.Tag = ""
+        Me.BindingNavigatorMoveLastItem1.Text = ">|"
+        Me.BindingNavigatorMoveLastItem1.ToolTipText = "t000319"
+        '
+        'BindingNavigatorMoveNextItem1
+        '
+        Me.BindingNavigatorMoveNextItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveNextItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveNextItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveNextItem1.Image = My.Resources.Resources.NextRecord
+        Me.BindingNavigatorMoveNextItem1.Name = "BindingNavigatorMoveNextItem1"
+        Me.BindingNavigatorMoveNextItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveNextItem1.Size = New System.Drawing.Size(27, 22)
+        Me.BindingNavigatorMoveNextItem1.Tag = ""
+        Me.BindingNavigatorMoveNextItem1.Text = ">>"
+        Me.BindingNavigatorMoveNextItem1.ToolTipText = "t000318"
+        '
+        'BindingNavigatorMovePreviousItem1
+        '
+        Me.BindingNavigatorMovePreviousItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMovePreviousItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMovePreviousItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMovePreviousItem1.Image = My.Resources.Resources.Previous
+        Me.BindingNavigatorMovePreviousItem1.Name = "BindingNavigatorMovePreviousItem1"
+        Me.BindingNavigatorMovePreviousItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMovePreviousItem1.Size = New System.Drawing.Size(27, 22)
+        Me.BindingNavigatorMovePreviousItem1.Tag = ""
+        Me.BindingNavigatorMovePreviousItem1.Text = "<<"
+        Me.BindingNavigatorMovePreviousItem1.ToolTipText = "t000317"
+        '
+        'BindingNavigatorMoveFirstItem1
+        '
+        Me.BindingNavigatorMoveFirstItem1.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorMoveFirstItem1.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.BindingNavigatorMoveFirstItem1.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Bold)
+        Me.BindingNavigatorMoveFirstItem1.Image = My.Resources.Resources.First
+        Me.BindingNavigatorMoveFirstItem1.Name = "BindingNavigatorMoveFirstItem1"
+        Me.BindingNavigatorMoveFirstItem1.RightToLeftAutoMirrorImage = True
+        Me.BindingNavigatorMoveFirstItem1.Size = New System.Drawing.Size(23, 22)
+        Me.BindingNavigatorMoveFirstItem1.Tag = ""
+        Me.BindingNavigatorMoveFirstItem1.Text = "|<"
+        Me.BindingNavigatorMoveFirstItem1.ToolTipText = "t000316"
+        '
+        'BindingNavigatorSeparator3
+        '
+        Me.BindingNavigatorSeparator3.Alignment = System.Windows.Forms.ToolStripItemAlignment.Right
+        Me.BindingNavigatorSeparator3.Name = "BindingNavigatorSeparator3"
+        Me.BindingNavigatorSeparator3.Size = New System.Drawing.Size(6, 25)
+        '
+        'lblCertificateNotes
+        '
+        Me.lblCertificateNotes.AutoSize = True
+        Me.lblCertificateNotes.Location = New System.Drawing.Point(11, 17)
+        Me.lblCertificateNotes.Name = "lblCertificateNotes"
+        Me.lblCertificateNotes.Size = New System.Drawing.Size(299, 13)
+        Me.lblCertificateNotes.TabIndex = 45
+        Me.lblCertificateNotes.Tag = "t000416"
+        Me.lblCertificateNotes.Text = "Standards and Calibration Methods Used for Gage Calibration:"
+        '
+        'txtCertificateNotes
+        '
+        Me.txtCertificateNotes.Location = New System.Drawing.Point(11, 40)
+        Me.txtCertificateNotes.Multiline = True
+        Me.txtCertificateNotes.Name = "txtCertificateNotes"
+        Me.txtCertificateNotes.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtCertificateNotes.Size = New System.Drawing.Size(391, 150)
+        Me.txtCertificateNotes.TabIndex = 46
+        '
+        'lblCertificateProcedure
+        '
+        Me.lblCertificateProcedure.AutoSize = True
+        Me.lblCertificateProcedure.Location = New System.Drawing.Point(11, 203)
+        Me.lblCertificateProcedure.Name = "lblCertificateProcedure"
+        Me.lblCertificateProcedure.Size = New System.Drawing.Size(236, 13)
+        Me.lblCertificateProcedure.TabIndex = 47
+        Me.lblCertificateProcedure.Tag = "t000417"
+        Me.lblCertificateProcedure.Text = "Calibration Procedure ANSI/NCSL Specification:"
+        '
+        'txtCertificateProcedure
+        '
+        Me.txtCertificateProcedure.Location = New System.Drawing.Point(14, 219)
+        Me.txtCertificateProcedure.MaxLength = 100
+        Me.txtCertificateProcedure.Name = "txtCertificateProcedure"
+        Me.txtCertificateProcedure.Size = New System.Drawing.Size(391, 20)
+        Me.txtCertificateProcedure.TabIndex = 48
+        '
+        'Panel1
+        '
+        Me.Panel1.AutoScroll = True
+        Me.Panel1.AutoSize = True
+        Me.Panel1.Controls.Add(Me.lblCertificateNotes)
+        Me.Panel1.Controls.Add(Me.txtCertificateNotes)
+        Me.Panel1.Controls.Add(Me.txtCertificateProcedure)
+        Me.Panel1.Controls.Add(Me.lblCertificateProcedure)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Location = New System.Drawing.Point(3, 60)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(679, 328)
+        Me.Panel1.TabIndex = 49
+        '
+        'GageICertificateDetailsInfoPanel
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoSize = True
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.PlainBindingNavigator1)
+        Me.Controls.Add(Me.InfoPanelHeadingControl1)
+        Me.Name = "GageICertificateDetailsInfoPanel"
+        Me.Padding = New System.Windows.Forms.Padding(3)
+        Me.Size = New System.Drawing.Size(685, 391)
+        CType(Me.PlainBindingNavigator1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PlainBindingNavigator1.ResumeLayout(False)
+        Me.PlainBindingNavigator1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents InfoPanelHeadingControl1 As CalibrationRecall4.InfoPanelHeadingControl
+    Friend WithEvents SaveToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PlainBindingNavigator1 As CalibrationRecall4.PlainBindingNavigator
+    Friend WithEvents BindingNavigatorMoveFirstItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMovePreviousItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveNextItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorMoveLastItem1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BindingNavigatorSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents lblCertificateNotes As System.Windows.Forms.Label
+    Friend WithEvents txtCertificateNotes As System.Windows.Forms.TextBox
+    Friend WithEvents lblCertificateProcedure As System.Windows.Forms.Label
+    Friend WithEvents txtCertificateProcedure As System.Windows.Forms.TextBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+
+End Class

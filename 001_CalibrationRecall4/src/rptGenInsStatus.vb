@@ -1,0 +1,7 @@
+''' <summary>
+''' Data source must supply ToolID, PartNo, Description, Location, Custodian, CalibrationDue,
+''' CurrentStatus fields.
+''' </summary>
+Public Class rptGenInsStatus
+
+End Class
