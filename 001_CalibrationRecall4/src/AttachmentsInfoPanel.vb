@@ -2,7 +2,7 @@ Public Class AttachmentsInfoPanel
     Inherits CalibrationRecall4.ListInfoPanelBase
 
     Public Sub New()
-        ShowLanguage(SharedSettings("lang"))
+        ShowLanguage(SharedSettings.Value("lang"))
 
         ' This call is required by the designer.
         InitializeComponent()
@@ -153,11 +153,11 @@ Public Class AttachmentsInfoPanel
 
     Private Sub AttachmentsInfoPanel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Only these three languages change the grid font; all others keep the designer font.
-        If SharedSettings("lang") = "hi-IN" Then
+        If SharedSettings.Value("lang") = "hi-IN" Then
             SetGridFont(Me.gridViewAttachments, "hi-IN")
-        ElseIf SharedSettings("lang") = "ja-JP" Then
+        ElseIf SharedSettings.Value("lang") = "ja-JP" Then
             SetGridFont(Me.gridViewAttachments, "ja-JP")
-        ElseIf SharedSettings("lang") = "zh-CN" Then
+        ElseIf SharedSettings.Value("lang") = "zh-CN" Then
             SetGridFont(Me.gridViewAttachments, "zh-CN")
         End If
 

@@ -1,5 +1,10 @@
 Public Class Authentication
 
+    ' Positions in the access string (see frmMain.InitializeRights).
+    Public Enum Role
+        ManageWorkgroup = 7
+    End Enum
+
     Public Shared Function IsAuthenticated() As Boolean
         Return My.Settings.LoggedIn
     End Function

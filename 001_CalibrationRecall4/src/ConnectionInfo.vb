@@ -23,7 +23,7 @@ Public Class ConnectionInfo
             If IsValid Then
                 ' Gives the part after the last backslash. With no backslash, LastIndexOf returns
                 ' -1 and the whole name is shown.
-                Return _fileName.Substring(_fileName.LastIndexOf("\") + 1)
+                Return _fileName.Substring(_fileName.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1)
             Else
                 ' Without a file name, localized text is shown in place of a database name.
                 Return (LanguageSupport.GetText("t000119"))

@@ -68,7 +68,7 @@ Public Class Customization
         ' alone picks the row. Returns the number of rows deleted.
         sql = "DELETE * FROM tblFields WHERE columnName=?"
         Dim param As OleDbParameter = DataHelper.GetParameter("ColumnName", columnName, False)
-        Return _dataHelper.ExecuteNonQuery(sql, param)
+        Return _dataHelper.ExecuteNonQuery(sql, {param})
     End Function
 
     Friend Function GetCustomFields() As DataTable
@@ -83,9 +83,9 @@ Public Class Customization
         Dim param As OleDbParameter = DataHelper.GetParameter("ColumnName", columnName, False)
         ' When no row has this column name, a row holding only the name and index is inserted. The
         ' same parameter serves both statements.
-        If _dataHelper.ExecuteNonQuery(sql, param) = 0 Then
+        If _dataHelper.ExecuteNonQuery(sql, {param}) = 0 Then
             sql = String.Format("INSERT into tblFields (columnName,displayIndex) VALUES (?,{0})", displayIndex)
-            _dataHelper.ExecuteInsertQuery(sql, param)
+            _dataHelper.ExecuteInsertQuery(sql, {param})
         End If
     End Sub
 
@@ -480,7 +480,7 @@ Public Class Customization
                         ' no tblFields row and change nothing.
                         Dim _sql1 As String = String.Format("Update tblFields SET DisplayIndex = {0} WHERE ColumnName = ?", Counter1)
                         Dim nameParam As OleDbParameter = DataHelper.GetParameter("ColumnName", element.Attribute("name").Value, False)
-                        _dataHelper.ExecuteNonQuery(_sql1, nameParam)
+                        _dataHelper.ExecuteNonQuery(_sql1, {nameParam})
                     End If
                     Counter1 += 1
                 Next

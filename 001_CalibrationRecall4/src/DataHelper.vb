@@ -298,7 +298,7 @@ Public Class DataHelper
 
             Using trans = conn.BeginTransaction()
 
-                For Each sql In sqlList
+                For Each sql As String In sqlList
                     affected += ExecuteNonQuery(trans, CommandType.Text, sql)
                 Next
                 trans.Commit()

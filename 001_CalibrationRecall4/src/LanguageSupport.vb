@@ -176,7 +176,7 @@ HandleGroupBoxes:
         Dim ISCS As [Telerik].WinControls.UI.IControlSpellChecker = C.GetControlSpellChecker(GetType(System.Windows.Forms.TextBox))
         Dim DSC As DocumentSpellChecker = TryCast(ISCS.SpellChecker, DocumentSpellChecker)
         Dim dataFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
-        Dim Dicts As String() = System.IO.Directory.GetFiles(dataFolder & "\Talsalix Group International\Calibration Recall 4\Dictionary")
+        Dim Dicts As String() = System.IO.Directory.GetFiles(dataFolder & "\Talsalix Group International\Calibration Recall 4\Dictionary".Replace("\"c, IO.Path.DirectorySeparatorChar))
         For Each D As String In Dicts
             'look for DE-de or EN-US
             If System.IO.Path.GetFileNameWithoutExtension(D) = Language.GetSingleTonInstace.CurrentResourceLanguage Then

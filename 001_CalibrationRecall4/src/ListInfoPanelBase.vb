@@ -11,6 +11,33 @@ Imports System.ComponentModel
 ''' <remarks></remarks>
 Public Class ListInfoPanelBase
 
+    ''' <summary>
+    ''' The main window's Gage, Workgroup, Rin and User objects, as the detail panels read them.
+    ''' </summary>
+    Friend Shared ReadOnly Property Gage() As Gage
+        Get
+            Return frmMain.Gage
+        End Get
+    End Property
+
+    Friend Shared ReadOnly Property Workgroup() As Workgroup
+        Get
+            Return frmMain.Workgroup
+        End Get
+    End Property
+
+    Friend Shared ReadOnly Property Rin() As Rin
+        Get
+            Return frmMain.Rin
+        End Get
+    End Property
+
+    Friend Shared ReadOnly Property User() As User
+        Get
+            Return frmMain.User
+        End Get
+    End Property
+
     Public Sub New()
         MyBase.New()
 

@@ -8,6 +8,25 @@ Public Class ParameterGroup
     'Purpose    :   To hold query properties
     '----------------------------------------------------------------------------
 
+    ''' <summary>
+    ''' The built-in RIN filters, as Rin.GetQueriedSQL reads them (Rin.BuiltInQueries).
+    ''' </summary>
+    Public Enum PARAMETERTYPE
+        Assignee = Rin.BuiltInQueries.Assignee
+        Open = Rin.BuiltInQueries.RINsOpen
+        Closed = Rin.BuiltInQueries.RINsClosed
+        SearchTextForRIN = Rin.BuiltInQueries.RINsByRinNumber
+        SearchTextForToolID = Rin.BuiltInQueries.RINsByToolID
+        SearchTextForPartNo = Rin.BuiltInQueries.RINsByPartNo
+    End Enum
+
+    ''' <summary>
+    ''' A query ID that names no saved query: the view's whole list.
+    ''' </summary>
+    Public Enum QueryTemplateType
+        BuiltIn = 0
+    End Enum
+
     Public Sub New()
 
     End Sub

@@ -9,6 +9,18 @@ Public Class SharedSettings
     ''' </summary>
     Private Shared _Settings As XmlDocument
 
+    ''' <summary>The key of the language setting.</summary>
+    Public Const LANGUAGE_ID As String = "lang"
+
+    ''' <summary>The shared "font" setting (as FontConverter writes it), or the default font.</summary>
+    Public Shared ReadOnly Property Font() As Font
+        Get
+            Dim s As String = Value("font")
+            If String.IsNullOrEmpty(s) Then Return Control.DefaultFont
+            Return CType(New FontConverter().ConvertFromInvariantString(s), Font)
+        End Get
+    End Property
+
     Public Shared Property Value(ByVal key As String) As String
         Get
             If _Settings Is Nothing Then LoadSettings()

@@ -2,6 +2,14 @@ Imports System.Data.OleDb
 
 
 Public MustInherit Class ViewDataBase
+    ''' <summary>
+    ''' The layout a record is entered or browsed in (frmMain.SetViewType: 1 split, 3 details).
+    ''' </summary>
+    Public Enum FormViewEntryTypes
+        BrowseMode = 1
+        AddMode = 3
+    End Enum
+
     Public Enum ViewTypes
         Gage = 0
         Rin = 1

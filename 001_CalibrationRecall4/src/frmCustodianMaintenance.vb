@@ -27,7 +27,7 @@ Public Class frmCustodianMaintenance
 
         ' The data source must stay a DataTable: items are DataRowView objects, and adding and
         ' saving cast DataSource back to DataTable.
-        ListBoxCustodians.DataSource = Gage.Custodian.GetCustodians
+        ListBoxCustodians.DataSource = MyGlobals.Gage.Custodian.GetCustodians
 
         ListBoxCustodians.DisplayMember = "Custodian"
         ListBoxCustodians.ValueMember = "CustodianID"
@@ -181,7 +181,7 @@ Public Class frmCustodianMaintenance
     Private Sub CompleteSave()
         Try
             Dim cap As DataTable = CType(ListBoxCustodians.DataSource, DataTable)
-            Gage.Custodian.SaveCustodians(cap)
+            MyGlobals.Gage.Custodian.SaveCustodians(cap)
         Catch ex As Exception
             ' A failed save is only reported. The table keeps its in-memory changes, and the
             ' dialog stays open.

@@ -36,7 +36,7 @@ Public Class frmSetPassword
         ' The comparison is case-sensitive. Two empty entries are equal, so an empty password gets
         ' through.
         If String.Compare(pass1, pass2) = 0 Then
-            User.ChangePassword(_UserID, HashPassword(CStr(_UserID), EncryptString(pass2)))
+            MyGlobals.User.ChangePassword(_UserID, HashPassword(CStr(_UserID), EncryptString(pass2)))
         Else
             MessageBoxManager.OK = LanguageSupport.GetText("t000108")
             MessageBoxManager.Register()

@@ -18,7 +18,7 @@ Partial Public Class hgLocationComboBox
         ComboBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", bs, fi.ColumnName))
         ComboBox1.Tag = fi
 
-        KeywordsTable = Gage.Location.GetLocations
+        KeywordsTable = MyGlobals.Gage.Location.GetLocations
 
     End Sub
 
@@ -55,6 +55,6 @@ Partial Public Class hgLocationComboBox
     ''' added in the meantime appear without rebinding.
     ''' </summary>
     Private Sub ComboBox1_Click(sender As System.Object, e As System.EventArgs) Handles ComboBox1.DropDown
-        KeywordsTable = Gage.Location.GetLocations 'reload locations
+        KeywordsTable = MyGlobals.Gage.Location.GetLocations 'reload locations
     End Sub
 End Class

@@ -19,7 +19,7 @@ Partial Public Class hgUserComboBox
         ComboBox1.Tag = fi
 
         ' Users are loaded only when bindings are set. Call Reload to refresh the list later.
-        KeywordsTable = Gage.Custodian.GetComboUsers
+        KeywordsTable = MyGlobals.Gage.Custodian.GetComboUsers
 
     End Sub
 
@@ -49,7 +49,7 @@ Partial Public Class hgUserComboBox
     Public Sub Reload()
         ' Reading the selection before the items are rebuilt lets it be restored afterwards.
         Dim tmp As String = ComboBox1.SelectedValue 'hold onto current selection
-        KeywordsTable = Gage.Custodian.GetComboUsers 'reload users
+        KeywordsTable = MyGlobals.Gage.Custodian.GetComboUsers 'reload users
         ComboBox1.SelectedValue = tmp
     End Sub
 End Class

@@ -1,0 +1,41 @@
+' Stand-in for Microsoft.VisualBasic.PowerPacks: a container control that draws its line shapes.
+Namespace Microsoft.VisualBasic.PowerPacks
+
+    Public MustInherit Class Shape
+        Public Property Name As String = ""
+        Public Property BorderColor As Color = Color.Black
+    End Class
+
+    Public Class LineShape
+        Inherits Shape
+        Public Property X1 As Integer
+        Public Property X2 As Integer
+        Public Property Y1 As Integer
+        Public Property Y2 As Integer
+    End Class
+
+    Public Class ShapeCollection
+        Inherits List(Of Shape)
+    End Class
+
+    Public Class ShapeContainer
+        Inherits Control
+
+        Public ReadOnly Property Shapes As New ShapeCollection
+
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            BackColor = Color.Transparent
+        End Sub
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            For Each line In Shapes.OfType(Of LineShape)()
+                Using pen As New Pen(line.BorderColor)
+                    e.Graphics.DrawLine(pen, line.X1, line.Y1, line.X2, line.Y2)
+                End Using
+            Next
+        End Sub
+    End Class
+
+End Namespace
