@@ -10,7 +10,6 @@ Public Module MyGlobals
 
     Public flag As Boolean
     Public GageRinID As Integer
-    Public _LoggeduserID As Integer
     Public _QueryID As Integer
     Public _ViewTID As Integer
     Public _strAction As String = String.Empty
@@ -28,6 +27,16 @@ Public Module MyGlobals
     Public Enum AuthenticationLevels
         CalibrationManager = 3
     End Enum
+
+    ''' <summary>The logged-in user's ID: the one the login stores in the settings.</summary>
+    Public Property _LoggeduserID() As Integer
+        Get
+            Return My.Settings.CurrentUserID
+        End Get
+        Set(ByVal value As Integer)
+            My.Settings.CurrentUserID = value
+        End Set
+    End Property
 
     ' Key material for the stored passwords and per-user layouts.
     Private ReadOnly CipherKey As Byte() = New Rfc2898DeriveBytes("CalibrationRecall4.UserData", Encoding.UTF8.GetBytes("tblUsers.xmlData"), 1000).GetBytes(48)

@@ -1,3 +1,5 @@
+Imports System.Collections.Specialized
+
 ''' <summary>
 ''' User maintenance view. A read-only, single-select grid sits above the user details panel, in
 ''' the layout of the workgroup view.
@@ -54,6 +56,78 @@ Public Class UserView
     Private Sub gridViewUsers_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles gridViewUsers.MouseUp
         GridView_MouseUp(sender, e)
     End Sub
+
+#Region " Public properties to access field chooser and text file exports "
+
+
+    ''' <summary>
+    ''' Retrieves the string collection used to store the grid column widths 
+    ''' from the user settings.
+    ''' </summary>
+    Friend Overrides ReadOnly Property GridSettingsWidth() As StringCollection
+        Get
+            ' Created on first use so the base view never receives Nothing.
+            If My.Settings.UserColumnWidth Is Nothing Then
+                My.Settings.UserColumnWidth = New StringCollection
+            End If
+            Return My.Settings.UserColumnWidth
+
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Retrieves the string collection used to store the grid column visibility 
+    ''' from the user settings.
+    ''' </summary>
+    Friend Overrides ReadOnly Property GridSettingsVisibility() As StringCollection
+        Get
+            If My.Settings.UserColumnVisibility Is Nothing Then
+                My.Settings.UserColumnVisibility = New StringCollection
+            End If
+            Return My.Settings.UserColumnVisibility
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Retrieves the string collection used to store the grid column order 
+    ''' from the user settings.
+    ''' </summary>
+    Friend Overrides ReadOnly Property GridSettingsOrder() As System.Collections.Specialized.StringCollection
+        Get
+            If My.Settings.UserColumnOrders Is Nothing Then
+                My.Settings.UserColumnOrders = New StringCollection
+            End If
+            Return My.Settings.UserColumnOrders
+        End Get
+    End Property
+
+
+    ''' <summary>
+    ''' Retrieves or sets the sort column name on the grid.
+    ''' </summary>
+    Friend Overrides Property GridSort() As String
+        Get
+            Return My.Settings.UserSort
+        End Get
+        Set(ByVal Value As String)
+            My.Settings.UserSort = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Retrieves or sets the sort order on the grid.
+    ''' </summary>
+    Friend Overrides Property GridSortOrder() As Short
+        Get
+            ' CShort throws OverflowException if the stored value is outside the Short range.
+            Return CShort(My.Settings.UserSortOrder)
+        End Get
+        Set(ByVal Value As Short)
+            My.Settings.UserSortOrder = Value
+        End Set
+    End Property
+
+#End Region
 
     Private Sub btnMoveDownView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMoveDownView.Click
         Me.Splitter2.SplitPosition += 100

@@ -944,6 +944,9 @@ Public Partial Class ViewBase
     End Sub
 
     Public Sub parentBindingSource_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ParentBindingSource.PositionChanged
+        ' Mono also raises this while a new data source is being set, before the position points at
+        ' a row of the list; Current throws then.
+        If _ParentBindingSource.Position >= _ParentBindingSource.Count OrElse (_ParentBindingSource.Position < 0 AndAlso _ParentBindingSource.Count > 0) Then Exit Sub
         ' BindingIndex is set only when the last list change was an item move, for example a sort.
         ' The current row is then followed to its new position, and its edit is cancelled rather
         ' than saved.

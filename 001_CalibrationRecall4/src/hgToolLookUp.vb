@@ -35,6 +35,8 @@ Partial Public Class hgToolLookUp
             Dim dr As DialogResult = tools.ShowDialog()
 
             If dr = DialogResult.OK Then
+                TextBox1.Text = tools.SelectedToolID
+                If TextBox1.DataBindings.Count > 0 Then TextBox1.DataBindings(0).WriteValue()
             End If
         End Using
     End Sub

@@ -43,7 +43,7 @@ Public Class StartupTests
     <Fact>
     Public Sub MainWindowIsBuiltAndLoadedWithNoDatabase()
         AppSettings.DatabasePath = ""
-        Using f As New frmMain
+        Using f As frmMain = CalibrationRecall4.My.MyProject.Forms.frmMain
             Dim load = GetType(frmMain).GetMethod("frmMain_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             load.Invoke(f, {f, EventArgs.Empty})
             Assert.False(f.PanelMain.Visible)

@@ -1,5 +1,11 @@
+Imports System.IO
+
+' The tests share the program's settings and its windows: one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
-''' What the tests share: the main program's settings.
+''' What the tests share: the main program's settings, a database made from the template in a temp
+''' folder, dialogs answered as a user would, and the main window logged in to a database.
 ''' </summary>
 Friend Module TestSupport
 
@@ -8,5 +14,78 @@ Friend Module TestSupport
             Return CalibrationRecall4.My.MySettings.Default
         End Get
     End Property
+
+    ''' <summary>A new database: a copy of the template the build makes, in a folder of its own.</summary>
+    Friend Function NewDatabase() As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "cr4tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim file = Path.Combine(folder, "test.mdb")
+        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NewDatabaseTemplate"), file)
+        Return file
+    End Function
+
+    ''' <summary>
+    ''' Runs answer on the first open form of type T, once, while the code under test shows it
+    ''' modally on this thread.
+    ''' </summary>
+    Friend Sub OnDialog(Of T As Form)(ByVal answer As Action(Of T))
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.DialogResult = DialogResult.None)
+                                   If f Is Nothing Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   answer(f)
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Answers the next message box with its first button, and returns its text.</summary>
+    Friend Function OnMessageBox(Optional ByVal thenDo As Action = Nothing) As Func(Of String)
+        Dim text As String = Nothing
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                                   If f Is Nothing Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   text = String.Join(vbLf, AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)) & f.Text
+                                   Dim b = AllControls(f).OfType(Of Button)().First()
+                                   b.PerformClick()
+                                   If thenDo IsNot Nothing Then thenDo()
+                               End Sub
+        timer.Start()
+        Return Function() text
+    End Function
+
+    Friend Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>Logs userName in through frmLogin2 when it shows.</summary>
+    Friend Sub AnswerLogin(ByVal userName As String, ByVal password As String, Optional ByVal beforeLogin As Action = Nothing)
+        OnDialog(Of frmLogin2)(Sub(f)
+                                   f.txtUsername.Text = userName
+                                   f.txtPassword.Text = password
+                                   If beforeLogin IsNot Nothing Then beforeLogin()
+                                   f.btnLogin.PerformClick()
+                               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The main window, as the program's own default instance (the one the views reach through
+    ''' MyGlobals), loaded, with the database open and userName logged in (the first user of a new
+    ''' database is created by this login).
+    ''' </summary>
+    Friend Function OpenMain(ByVal database As String, Optional ByVal userName As String = "admin", Optional ByVal password As String = "", Optional ByVal beforeLogin As Action = Nothing) As frmMain
+        AppSettings.DatabasePath = ""
+        AppSettings.LoggedIn = False
+        Dim main As frmMain = CalibrationRecall4.My.MyProject.Forms.frmMain
+        Dim load = GetType(frmMain).GetMethod("frmMain_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        load.Invoke(main, {main, EventArgs.Empty})
+        AnswerLogin(userName, password, beforeLogin)
+        main.OpenDatabase(database)
+        Return main
+    End Function
 
 End Module

@@ -392,6 +392,62 @@ Namespace My
                 Me("WGColumnWidth") = value
             End Set
         End Property
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property UserColumnOrders() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("UserColumnOrders"),Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set
+                Me("UserColumnOrders") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property UserColumnVisibility() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("UserColumnVisibility"),Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set
+                Me("UserColumnVisibility") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Property UserColumnWidth() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("UserColumnWidth"),Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set
+                Me("UserColumnWidth") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property UserSort() As String
+            Get
+                Return CType(Me("UserSort"),String)
+            End Get
+            Set
+                Me("UserSort") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property UserSortOrder() As Integer
+            Get
+                Return CType(Me("UserSortOrder"),Integer)
+            End Get
+            Set
+                Me("UserSortOrder") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
