@@ -83,7 +83,7 @@ Public Class Reports
     Dim ReportDefFileSpecStr As String
     ' The layout folder sits next to the executable. For example, C:\App\Cal.exe resolves to
     ' C:\App\ActiveReport\RINStatus.rpx.
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\RINStatus.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\RINStatus.rpx"
 
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
@@ -115,7 +115,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\RINDetail.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\RINDetail.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -134,7 +134,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\RINDetail.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\RINDetail.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -154,7 +154,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListGeneralInstrumentStatus.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListGeneralInstrumentStatus.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -178,7 +178,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailGeneralInstrumentInfo.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailGeneralInstrumentInfo.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -196,7 +196,7 @@ Public Class Reports
     Dim newRptWindow As New frmActiveReportViewer
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailGeneralInstrumentInfo.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailGeneralInstrumentInfo.rpx"
 
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
@@ -217,7 +217,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListInstrumentRecallStatus.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListInstrumentRecallStatus.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -246,7 +246,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailInstrumentRecall.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailInstrumentRecall.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -266,7 +266,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailInstrumentRecall.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailInstrumentRecall.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -293,11 +293,11 @@ Public Class Reports
     Dim ReportDefFileSpecStr As String
     Dim ReportDefFileSpecStrSub1 As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailInstrumentHistory.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailInstrumentHistory.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
-    ReportDefFileSpecStrSub1 = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailInstrumentHistorySub1.rpx"
+    ReportDefFileSpecStrSub1 = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailInstrumentHistorySub1.rpx"
 
     'Detail Level Sub Report
     Using srStream1 As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStrSub1)
@@ -326,7 +326,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\DetailCalibrationCertificate.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\DetailCalibrationCertificate.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -364,7 +364,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListCalibrationSchedule.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListCalibrationSchedule.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -387,7 +387,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListCalibration1.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListCalibration1.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -407,7 +407,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListCalibration2.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListCalibration2.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using
@@ -427,7 +427,7 @@ Public Class Reports
     Dim rpt As New ActiveReport
     Dim ReportDefFileSpecStr As String
 
-    ReportDefFileSpecStr = Application.ExecutablePath.Substring(0, Application.ExecutablePath.LastIndexOf(IO.Path.DirectorySeparatorChar)) + "\ActiveReport\ListCalibrationOverdue.rpx"
+    ReportDefFileSpecStr = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(IO.Path.DirectorySeparatorChar) + "\ActiveReport\ListCalibrationOverdue.rpx"
     Using srStream As System.Xml.XmlReader = System.Xml.XmlReader.Create(ReportDefFileSpecStr)
       rpt.LoadLayout(srStream)
     End Using

@@ -822,7 +822,7 @@ Partial Public Class frmMain
                     Me.Cursor = Cursors.Default
                 Else
                     Me.Cursor = Cursors.Default
-                    My.Settings.LoggedIn = True
+                    ShowNoDatabaseDialog()
                 End If
             End If
         End If

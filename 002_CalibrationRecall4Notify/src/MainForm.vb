@@ -51,7 +51,6 @@ Public Class MainForm
     End Sub
     Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OptionsToolStripMenuItem.Click
         Dim frmOptions As New Options
-        frmOptions.chkRunOnStartup.Checked = True
         frmOptions.ShowDialog()
     End Sub
     Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -5,9 +5,10 @@ Public Class Utility
         Dim RootPath As String
         Dim PathParts As String()
         Dim ResultPath As String
-        PathParts = ExecutablePath.Split("\"c)
-        ' Drops the file name and its folder, so the target is looked up in a sibling folder.
-        ResultPath = String.Join("\\", PathParts, 0, PathParts.Count() - 2) & "\\Calibration Recall 4\\CalibrationRecall4.exe"
+        PathParts = ExecutablePath.Split(IO.Path.DirectorySeparatorChar)
+        ' Drops the file name and the notifier's folders (002_CalibrationRecall4Notify/src/bin/Debug/net48),
+        ' so the target is looked up in the main program's sibling folder.
+        ResultPath = String.Join("/", PathParts, 0, PathParts.Count() - 6) & "/001_CalibrationRecall4/src/bin/Debug/net48/CalibrationRecall4.exe"
         RootPath = ResultPath
         Return RootPath
     End Function

@@ -20,7 +20,11 @@ Friend Module TestSupport
         Dim folder = Path.Combine(Path.GetTempPath(), "cr4tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim file = Path.Combine(folder, "test.mdb")
-        IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NewDatabaseTemplate"), file)
+        Dim template = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NewDatabaseTemplate")
+        IO.File.Copy(template, file)
+        ' The program looks for the template beside its exe (Application.StartupPath), which under
+        ' the test host is the host's folder.
+        If Not IO.File.Exists(Path.Combine(Application.StartupPath, "NewDatabaseTemplate")) Then IO.File.Copy(template, Path.Combine(Application.StartupPath, "NewDatabaseTemplate"))
         Return file
     End Function
 
@@ -49,7 +53,8 @@ Friend Module TestSupport
                                    If f Is Nothing Then Return
                                    timer.Stop()
                                    timer.Dispose()
-                                   text = String.Join(vbLf, AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)) & f.Text
+                                   ' Mono's message box draws its text itself: it keeps it in a field.
+                                   text = f.Text & vbLf & CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                                    Dim b = AllControls(f).OfType(Of Button)().First()
                                    b.PerformClick()
                                    If thenDo IsNot Nothing Then thenDo()
