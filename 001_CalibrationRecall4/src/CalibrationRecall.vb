@@ -716,6 +716,7 @@ Public Class Utility
 		message.[To].Add([to])
 		message.Subject = strSub
 		message.Body = strBody
+		emailclient.Credentials = New System.Net.NetworkCredential(strUname, strPwd)
 		emailclient.Send(message)
 		Return True
 	End Function

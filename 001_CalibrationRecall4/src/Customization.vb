@@ -500,8 +500,10 @@ Public Class Customization
             Case FieldType.Numeric
                 myControl = New DBNumberText
                 ' This binds the inner TextBox1 rather than the wrapper, so the number text
-                ' follows the column.
-                CType(myControl, DBNumberText).TextBox1.DataBindings.Add(New Binding("Text", bs, fi.ColumnName))
+                ' follows the column. An empty box is stored as no number.
+                Dim numberBinding As New Binding("Text", bs, fi.ColumnName)
+                AddHandler numberBinding.Parse, Sub(sender, e) If CStr(e.Value) = "" Then e.Value = DBNull.Value
+                CType(myControl, DBNumberText).TextBox1.DataBindings.Add(numberBinding)
                 CType(myControl, DBNumberText).Font = fnt
             Case FieldType.Memo
                 myControl = New TextBox

@@ -96,7 +96,7 @@ Public Class Location
                         Else
                             r2 = Me.GetLocationID(CType(r("Location", DataRowVersion.Original), String))
                             If Not IsNothing(r2) Then
-                                Me.DeleteLocation(CType(r2("LocationID"), Integer))
+                                Me.UpdateLocation(CType(r2("LocationID"), Integer), r("Location", DataRowVersion.Current).ToString)
                             End If
                         End If
                 End Select

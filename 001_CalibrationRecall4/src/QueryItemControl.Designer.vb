@@ -80,6 +80,9 @@ Partial Class QueryItemControl
         'numericValue
         '
         resources.ApplyResources(Me.numericValue, "numericValue")
+        Me.numericValue.DecimalPlaces = 2
+        Me.numericValue.Maximum = New Decimal(New Integer() {1000000000, 0, 0, 0})
+        Me.numericValue.Minimum = New Decimal(New Integer() {1000000000, 0, 0, -2147483648})
         Me.numericValue.Name = "numericValue"
         '
         'dateValue

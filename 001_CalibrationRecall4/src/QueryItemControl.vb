@@ -17,6 +17,7 @@ Public Class QueryItemControl
         _fields = fields
         _operators = operators
         _queryItemID = itemID
+        _queryItemGroup = itemGroup
         'remove the NoCalibrationReq field
         Dim removeSamples As FieldInfo = Nothing
         ' _fields is the caller's list, not a copy, so the removal also changes the list passed
@@ -30,8 +31,8 @@ Public Class QueryItemControl
         'load the combobox with fields
         comboFields.DataSource = _fields
 
-        ' The operator's category decides which editor receives the stored value. CDate and CDec
-        ' throw on text they cannot parse.
+        ' The operator's category decides which editor receives the stored value. CDate and
+        ' Decimal.Parse throw on text they cannot parse; numbers are stored in the invariant culture.
         If String.IsNullOrEmpty(value) = False Then
             For Each qo As CustomQuery.QueryOperator In operators
                 If qo.OperatorType = operatorType Then
@@ -39,7 +40,7 @@ Public Class QueryItemControl
                         Case CustomQuery.QueryOperator.Categories.dateTime
                             Me.dateValue.Value = CDate(value)
                         Case CustomQuery.QueryOperator.Categories.numeric
-                            Me.numericValue.Value = CDec(value)
+                            Me.numericValue.Value = Decimal.Parse(value, Globalization.CultureInfo.InvariantCulture)
                         Case Else
                             Me.txtValue.Text = value
                     End Select
@@ -111,7 +112,7 @@ Public Class QueryItemControl
             Dim fi As FieldInfo = DirectCast(comboFields.SelectedItem, FieldInfo)
             Select Case fi.FieldType
                 Case Customization.FieldType.Numeric
-                    Return CStr(Me.numericValue.Value)
+                    Return Me.numericValue.Value.ToString(Globalization.CultureInfo.InvariantCulture)
                 Case Customization.FieldType.DateTime
                     ' Uses the current culture's date format, the same format CDate reads back in
                     ' Initialize.
@@ -124,7 +125,7 @@ Public Class QueryItemControl
 
     Public ReadOnly Property ItemGroup() As Integer
         Get
-            Return 0
+            Return _queryItemGroup
         End Get
     End Property
 

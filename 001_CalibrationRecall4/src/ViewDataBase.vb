@@ -213,11 +213,9 @@ Public MustInherit Class ViewDataBase
     End Function
 
     Public Function AddCustomField(ByVal columnName As String, ByVal fieldType As Customization.FieldType) As String
-        Dim errorMessage As String = Customization.AddCustomField(_viewType, columnName, columnName, fieldType)
-        If Not String.IsNullOrEmpty(errorMessage) Then
-            DataHelper.ResetSchemaTables()
-        End If
-        Return errorMessage
+        Dim newColumnName As String = Customization.AddCustomField(_viewType, columnName, columnName, fieldType)
+        DataHelper.ResetSchemaTables()
+        Return newColumnName
     End Function
 
     Public Sub DeleteCustomColumn(ByVal columnName As String)

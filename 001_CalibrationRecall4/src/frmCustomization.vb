@@ -56,8 +56,7 @@ Public Class frmCustomization
 
     ''' <summary>
     ''' Negative direction moves the selected field up and positive moves it down. At the first or
-    ''' last row newIndex stays -1 and nothing changes. Example: moving index 3 down gives it
-    ''' position 4 and gives the field at 4 position 3.
+    ''' last row newIndex stays -1 and nothing changes. The two fields swap their display indexes.
     ''' </summary>
     Private Sub SwapFieldPositions(ByVal direction As Integer)
         If IsNothing(listBoxFields.SelectedValue) Then Return
@@ -81,8 +80,8 @@ Public Class frmCustomization
         If newIndex > -1 AndAlso Not IsNothing(listBoxFields.Items(newIndex)) Then
             nfi = listBoxFields.Items(newIndex)
 
-            _ViewData.Customization.SetFieldPosition(cfi.ColumnName, newIndex)
-            _ViewData.Customization.SetFieldPosition(nfi.ColumnName, index)
+            _ViewData.Customization.SetFieldPosition(cfi.ColumnName, nfi.DisplayIndex)
+            _ViewData.Customization.SetFieldPosition(nfi.ColumnName, cfi.DisplayIndex)
 
             LoadFieldsListBox()
             listBoxFields.SelectedIndex = newIndex

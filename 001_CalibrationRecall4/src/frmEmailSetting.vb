@@ -78,8 +78,7 @@ Public Class frmEmailSetting
         'Following Code update SMTP server Configutaion  information to Database  by calling Smtp functions
 
         Dim IsValidate As Boolean = True 
-        ' IsSave decides only whether the dialog hides after the settings are written; IsValidate
-        ' decides whether they are written.
+        ' A blank server or user name (IsSave) or a failed check (IsValidate) leaves the settings unwritten.
         Dim IsSave As Boolean = True
 
         ' Disabled so a second click cannot start another test mail; it is re-enabled at the end
@@ -134,20 +133,20 @@ Public Class frmEmailSetting
             IsValidate = False
         End Try
 
-        If (IsValidate) Then
+        If IsValidate AndAlso IsSave Then
             ' Following code save SMTP information authenticate information 
-            Dim smtpPort As Short = 25
+            Dim smtpPort As Integer = 25
             ' Text that is not numeric, such as "" or "25a", keeps the default port 25.
             If IsNumeric(TextBox1.Text.Trim().ToString()) Then
-                smtpPort = CType(TextBox1.Text.Trim().ToString(), Short)
+                smtpPort = CType(TextBox1.Text.Trim().ToString(), Integer)
             End If
             smtp.UpdateConfigurationSetting(txtUserName.Text.Trim().ToString(), txtSMTP.Text.Trim().ToString(), txtUserName.Text.Trim().ToString(), txtPassword.Text.Trim().ToString(), smtpPort)
 
             ' To know  whether save or update configuration information
 
             If (IsSave) Then
-                ' Hide rather than Close keeps this form instance undisposed for the caller.
-                Me.Hide()
+                ' Ends ShowDialog (Mono keeps the modal loop of a hidden form) and leaves the form undisposed for the caller.
+                Me.DialogResult = DialogResult.OK
             End If
 
         End If

@@ -83,6 +83,7 @@ Public Class frmKeywordMaintenance
     If Not IsNothing(drv) Then
 
       _selectedKeyword = drv.Row("OptionValue").ToString
+      txtModifyDelete.Text = _selectedKeyword
 
       txtModifyDelete.Enabled = True
       btnModify.Enabled = True
@@ -91,7 +92,7 @@ Public Class frmKeywordMaintenance
 
     Else
 
-      txtModifyDelete.Text = _selectedKeyword
+      txtModifyDelete.Text = String.Empty
 
       txtModifyDelete.Enabled = False
       btnModify.Enabled = False

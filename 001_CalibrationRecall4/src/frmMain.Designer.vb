@@ -91,6 +91,11 @@ Partial Class frmMain
         Me.mnuActivate = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuDeactivate = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuClear = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuFormNumbers = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuPreferences = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuInstallationGuide = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ResetDemoPeriodToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
         Me.StatusLabel = New System.Windows.Forms.ToolStripStatusLabel()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
@@ -191,7 +196,7 @@ Partial Class frmMain
         '
         'mnuEdit
         '
-        Me.mnuEdit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripSeparator3, Me.mnuCut, Me.mnuCopy, Me.mnuPaste, Me.mnuUndo, Me.ToolStripSeparator4, Me.mnuAddGage, Me.mnuDeleteGage, Me.mnuAddRin, Me.mnuDeleteRin, Me.mnuAddUser, Me.mnuDeleteUser, Me.mnuAddWorkgroup, Me.mnuDeleteWorkgroup, Me.mnuAddReport, Me.mnuDeleteReport})
+        Me.mnuEdit.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolStripSeparator3, Me.mnuCut, Me.mnuCopy, Me.mnuPaste, Me.mnuUndo, Me.mnuClear, Me.ToolStripSeparator4, Me.mnuAddGage, Me.mnuDeleteGage, Me.mnuAddRin, Me.mnuDeleteRin, Me.mnuAddUser, Me.mnuDeleteUser, Me.mnuAddWorkgroup, Me.mnuDeleteWorkgroup, Me.mnuAddReport, Me.mnuDeleteReport})
         Me.mnuEdit.Name = "mnuEdit"
         resources.ApplyResources(Me.mnuEdit, "mnuEdit")
         Me.mnuEdit.Tag = "t000025"
@@ -374,7 +379,7 @@ Partial Class frmMain
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCustomize, Me.mnuOptions, Me.ToolStripToolsSeparator, Me.mnuCustMaintenance, Me.mnuLocationMaintenance, Me.toolStripSeparatorToolsMenu, Me.SendMailToolStripMenuItem, Me.mnuEmailSetting, Me.LanguageToolStripMenuItem})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCustomize, Me.mnuOptions, Me.ToolStripToolsSeparator, Me.mnuCustMaintenance, Me.mnuLocationMaintenance, Me.mnuFormNumbers, Me.mnuPreferences, Me.toolStripSeparatorToolsMenu, Me.SendMailToolStripMenuItem, Me.mnuEmailSetting, Me.LanguageToolStripMenuItem})
         Me.mnuTools.Name = "mnuTools"
         resources.ApplyResources(Me.mnuTools, "mnuTools")
         Me.mnuTools.Tag = "t000049"
@@ -519,7 +524,7 @@ Partial Class frmMain
         '
         'mnuHelp
         '
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContents, Me.mnuTechnicalSupport, Me.mnuContactUs, Me.ToolStripSeparator9, Me.mnuActivate, Me.mnuDeactivate, Me.mnuAbout})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContents, Me.mnuInstallationGuide, Me.mnuTechnicalSupport, Me.mnuContactUs, Me.ToolStripSeparator9, Me.mnuActivate, Me.mnuDeactivate, Me.ResetDemoPeriodToolStripMenuItem, Me.mnuAbout})
         Me.mnuHelp.Name = "mnuHelp"
         resources.ApplyResources(Me.mnuHelp, "mnuHelp")
         Me.mnuHelp.Tag = "t000070"
@@ -570,6 +575,33 @@ Partial Class frmMain
         Me.mnuAbout.Name = "mnuAbout"
         resources.ApplyResources(Me.mnuAbout, "mnuAbout")
         Me.mnuAbout.Tag = "t000078"
+        '
+        'mnuClear
+        '
+        Me.mnuClear.Name = "mnuClear"
+        Me.mnuClear.Tag = "t002002"
+        Me.mnuClear.Text = "Clear"
+        '
+        'mnuFormNumbers
+        '
+        Me.mnuFormNumbers.Name = "mnuFormNumbers"
+        Me.mnuFormNumbers.Tag = "t000054"
+        Me.mnuFormNumbers.Text = "Setup Form Numbers..."
+        '
+        'mnuPreferences
+        '
+        Me.mnuPreferences.Name = "mnuPreferences"
+        Me.mnuPreferences.Text = "Preferences..."
+        '
+        'mnuInstallationGuide
+        '
+        Me.mnuInstallationGuide.Name = "mnuInstallationGuide"
+        Me.mnuInstallationGuide.Text = "Installation Guide..."
+        '
+        'ResetDemoPeriodToolStripMenuItem
+        '
+        Me.ResetDemoPeriodToolStripMenuItem.Name = "ResetDemoPeriodToolStripMenuItem"
+        Me.ResetDemoPeriodToolStripMenuItem.Text = "Reset Demo Period..."
         '
         'StatusStrip1
         '
@@ -729,6 +761,11 @@ Partial Class frmMain
     Friend WithEvents mnuContactUs As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFormNumbers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPreferences As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInstallationGuide As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResetDemoPeriodToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents PanelMain As System.Windows.Forms.Panel

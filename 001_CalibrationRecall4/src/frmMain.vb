@@ -26,6 +26,7 @@ Partial Public Class frmMain
             viewNumber += 1
         Next
         InitializeMenus()
+        SetResizeHandler()
 
         SetAppVariables()
 
@@ -254,7 +255,7 @@ Partial Public Class frmMain
             RinView1.RinDetailsInfoPanel1.btnSendMail.ToolTipText = LanguageSupport.GetText("t000519") 'Email can not be sent because email setting was not configured 
         End If
     End Sub
-    Private Sub ResetDemoPeriodToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResetDemoPeriodToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetDemoPeriodToolStripMenuItem.Click
 
         'use the ShowDialog method, which makes the dialog modal so the user cannot
         'switch applications while using it.
@@ -508,6 +509,8 @@ Partial Public Class frmMain
                 If CurrentView.Name <> "UserView1" Then SetView(ViewDataBase.ViewTypes.User)
             Case "mnuViewWorkGroups"
                 If CurrentView.Name <> "WorkgroupView1" Then SetView(ViewDataBase.ViewTypes.Workgroup)
+            Case "mnuViewReports"
+                ReportsView1.BringToFront()
 
             Case "mnuSplitView"
                 SetViewType(1)
@@ -798,7 +801,7 @@ Partial Public Class frmMain
                     Next
 
                     SetStatus(Nothing)
-                    SetView(ViewIndex)
+                    SetView(CType(My.Settings.DefaultViewIndex, ViewDataBase.ViewTypes))
                 Catch ex As Exception
                     SetStatus(Nothing)
                     'logon failed if we catch here, so reset connection info and
@@ -1242,9 +1245,11 @@ Partial Public Class frmMain
 
     Public Function GetFocusedControl(ByVal prop As Integer) As Boolean
         'Get handle of focused Control
-        Dim hwnd As IntPtr = Win32API.GetFocus()
-        'Convert to a control in the framework
-        Dim ctrl As Control = Win32API.GetFrameWorkControl(hwnd)
+        'The innermost active control has the focus
+        Dim ctrl As Control = Me.ActiveControl
+        Do While TypeOf ctrl Is ContainerControl AndAlso CType(ctrl, ContainerControl).ActiveControl IsNot Nothing
+            ctrl = CType(ctrl, ContainerControl).ActiveControl
+        Loop
         If ctrl.GetType() Is GetType(TextBox) Then
             'need to handle conversion to textbox if we want to do this
             DoTextBoxCommand(CType(ctrl, TextBox), prop)
@@ -1473,7 +1478,18 @@ Partial Public Class frmMain
 
 
     Public Sub MoveViewDown()
-
+        For Each c As Control In CurrentView.Controls
+            If TypeOf c Is TableLayoutPanel Then
+                Dim pnl As TableLayoutPanel = CType(c, TableLayoutPanel)
+                If pnl.RowStyles(2).Height >= 10 Then
+                    pnl.RowStyles(1).Height = pnl.RowStyles(1).Height + 10
+                    pnl.RowStyles(2).Height = pnl.RowStyles(2).Height - 10
+                Else
+                    pnl.RowStyles(1).Height = 100
+                    pnl.RowStyles(2).Height = 0
+                End If
+            End If
+        Next
     End Sub
 
 
@@ -1540,7 +1556,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1554,7 +1570,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
 
@@ -1570,7 +1586,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
 
@@ -1586,7 +1602,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1601,7 +1617,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
 
@@ -1617,7 +1633,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1633,7 +1649,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1649,7 +1665,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1663,7 +1679,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1677,7 +1693,7 @@ Partial Public Class frmMain
                 = Windows.Forms.DialogResult.OK Then
 
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
     Private Sub HebrewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HebrewToolStripMenuItem.Click
@@ -1688,7 +1704,7 @@ Partial Public Class frmMain
                 LanguageSupport.GetText("t000003"), MessageBoxButtons.OK, MessageBoxIcon.Information) _
                 = Windows.Forms.DialogResult.OK Then
             MessageBoxManager.Unregister()
-            Me.Hide()
+            Me.Close()
         End If
 
     End Sub
@@ -1723,7 +1739,7 @@ Partial Public Class frmMain
                 FrenchToolStripMenuItem.ForeColor = Color.Red
                 FrenchToolStripMenuItem.Font = fntlanuagemenu
                 RemoveHandler FrenchToolStripMenuItem.Click, AddressOf FrenchToolStripMenuItem_Click
-            Case "ar-IQ"
+            Case "ar-BH"
                 ArabicToolStripMenuItem.ForeColor = Color.Red
                 ArabicToolStripMenuItem.Font = fntlanuagemenu
                 RemoveHandler ArabicToolStripMenuItem.Click, AddressOf ArabicToolStripMenuItem_Click

@@ -28,8 +28,12 @@ Module modmain
         End If
     End Sub
 
+    ''' <summary>
+    ''' The language chosen last (Tools > Language) is the program's language from the start.
+    ''' </summary>
     Private Sub SetCulture()
-
+        If Not String.IsNullOrEmpty(My.Settings.LastSelectedLanguage) Then SharedSettings.Value("lang") = My.Settings.LastSelectedLanguage
+        MyGlobals.ShowLanguage(SharedSettings.Value("lang"))
     End Sub
 
 End Module

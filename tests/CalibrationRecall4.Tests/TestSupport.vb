@@ -93,4 +93,20 @@ Friend Module TestSupport
         Return main
     End Function
 
+    ''' <summary>Runs action, answering each message box it shows with its first button; returns their texts.</summary>
+    Friend Function AnswerMessageBoxes(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                                       If f Is Nothing Then Return
+                                       texts.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                       AllControls(f).OfType(Of Button)().First().PerformClick()
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
 End Module
