@@ -242,6 +242,16 @@ Public Module MyGlobals
         Return Uri.EscapeDataString(If(text, String.Empty))
     End Function
 
+    ''' <summary>
+    ''' Under Mono a named mutex holds within one process only: a lock on a file named after it in
+    ''' the temp folder, held until the process ends, tells whether another process runs.
+    ''' </summary>
+    Public Function FirstInstance(ByVal name As String) As Boolean
+        Dim fd As Integer = Mono.Unix.Native.Syscall.open(IO.Path.Combine(IO.Path.GetTempPath(), name & ".lock"), Mono.Unix.Native.OpenFlags.O_CREAT Or Mono.Unix.Native.OpenFlags.O_RDWR, Mono.Unix.Native.FilePermissions.DEFFILEMODE)
+        Dim lock As New Mono.Unix.Native.Flock With {.l_type = Mono.Unix.Native.LockType.F_WRLCK}
+        Return Mono.Unix.Native.Syscall.fcntl(fd, Mono.Unix.Native.FcntlCommand.F_SETLK, lock) = 0
+    End Function
+
     Public Function MachineName() As String
         Return Environment.MachineName
     End Function

@@ -746,10 +746,12 @@ Public Partial Class ViewBase
                 dg.DataSource = dgv.Tables(0)
 
 
+                GridView.DataSource = Nothing
                 ParentBindingSource.DataSource = dgv
                 If dgv.Tables.Count > 0 Then
                     ParentBindingSource.DataMember = dgv.Tables(0).TableName
                 End If
+                GridView.DataSource = ParentBindingSource
 
                 ' Retrieve the information about all db fields in this view.
                 Dim allFields As Dictionary(Of String, FieldInfo) = ViewDataBase.GetAllFields

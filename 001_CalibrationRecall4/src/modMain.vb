@@ -10,6 +10,7 @@ Module modmain
         ' IFP comes back True only for the process that gets ownership, which is the first running
         ' instance.
         mutex = New Mutex(True, "CalibrationRecall4", IFP)
+        IFP = IFP AndAlso MyGlobals.FirstInstance("CalibrationRecall4")
         ' The settings upgrade runs before the instance check, so a second launch also performs
         ' it.
         If My.Settings.RequiresUpdate = True Then

@@ -43,6 +43,19 @@ Public Class LicenceAndToolsTests
     End Sub
 
     <Fact>
+    Public Sub ASecondStartExitsWhileTheProgramRuns()
+        ' This process holds the program's instance lock, as a first start does.
+        Assert.True(MyGlobals.FirstInstance("CalibrationRecall4"))
+        Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalibrationRecall4.exe") & """") With {.UseShellExecute = False}
+        Using second = Process.Start(start)
+            Dim exited = second.WaitForExit(30000)
+            If Not exited Then second.Kill()
+            Assert.True(exited)
+            Assert.Equal(0, second.ExitCode)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ActivationIsRefusedOnlineAndAWrongPhoneCodeToo()
         AppSettings.Activated = False
         Using f As New frmActivate
