@@ -63,33 +63,47 @@ Namespace Microsoft.Reporting.WinForms
     End Class
 
     Public Class LocalReport
+        Private _resource As String = ""
+        Private _resourceAssembly As Global.System.Reflection.Assembly
         Public Property ReportPath As String = ""
-        Public Property ReportEmbeddedResource As String = ""
         Public ReadOnly Property DataSources As New List(Of ReportDataSource)
-        Friend Definition As String
+        Private _definition As Byte()
         Public Event SubreportProcessing As SubreportProcessingEventHandler
 
+        ' The name of a report definition embedded in the assembly that names it.
+        Public Property ReportEmbeddedResource As String
+            Get
+                Return _resource
+            End Get
+            <Global.System.Runtime.CompilerServices.MethodImpl(Global.System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+            Set(ByVal value As String)
+                _resource = value
+                _resourceAssembly = Global.System.Reflection.Assembly.GetCallingAssembly()
+            End Set
+        End Property
+
         Public Sub LoadReportDefinition(ByVal stream As IO.Stream)
-            Using reader As New IO.StreamReader(stream, True)
-                Definition = reader.ReadToEnd()
-            End Using
+            Dim copy As New IO.MemoryStream()
+            stream.CopyTo(copy)
+            _definition = copy.ToArray()
         End Sub
 
-        ' The report definition: loaded, embedded in the program, or a file.
+        ' The report definition: loaded, embedded in the program, or a file; the XML reader finds
+        ' its encoding.
         Friend Function ReadDefinition() As XmlDocument
-            Dim xml = Definition
-            If xml Is Nothing AndAlso ReportEmbeddedResource <> "" Then
-                Using s = Global.System.Reflection.Assembly.GetEntryAssembly().GetManifestResourceStream(ReportEmbeddedResource)
-                    If s Is Nothing Then Throw New IO.FileNotFoundException("The report definition '" & ReportEmbeddedResource & "' could not be found.")
-                    Using r As New IO.StreamReader(s, True)
-                        xml = r.ReadToEnd()
-                    End Using
-                End Using
-            End If
-            If xml Is Nothing AndAlso ReportPath <> "" Then xml = IO.File.ReadAllText(ReportPath)
-            If xml Is Nothing Then Return Nothing
             Dim doc As New XmlDocument()
-            doc.LoadXml(xml)
+            If _definition IsNot Nothing Then
+                doc.Load(New IO.MemoryStream(_definition))
+            ElseIf _resource <> "" Then
+                Using s = _resourceAssembly.GetManifestResourceStream(_resource)
+                    If s Is Nothing Then Throw New IO.FileNotFoundException("The report definition '" & _resource & "' could not be found.")
+                    doc.Load(s)
+                End Using
+            ElseIf ReportPath <> "" Then
+                doc.Load(ReportPath)
+            Else
+                Return Nothing
+            End If
             Return doc
         End Function
     End Class
@@ -105,12 +119,6 @@ Namespace Microsoft.Reporting.WinForms
             Controls.Add(_text)
         End Sub
 
-        Public ReadOnly Property RenderedText As String
-            Get
-                Return _text.Text
-            End Get
-        End Property
-
         Public Sub Reset()
             LocalReport = New LocalReport
             _text.Text = ""
@@ -125,43 +133,62 @@ Namespace Microsoft.Reporting.WinForms
             End Try
         End Sub
 
+        ' The title is the body's own text boxes; each table of the definition lists its data set's
+        ' rows under its header row, a column for each detail cell "=Fields!Name.Value" (in the
+        ' cell's Format, if it has one). With no definition, each data source is listed whole.
         Private Function Render(ByVal definition As XmlDocument) As String
             Dim sb As New Text.StringBuilder()
-            Dim columns As New List(Of KeyValuePair(Of String, String))
-            If definition IsNot Nothing Then
-                Dim title = definition.SelectNodes("//*[local-name()='Textbox' and contains(@Name,'Heading')]//*[local-name()='Value']")
-                For Each t As XmlNode In title
-                    sb.AppendLine(t.InnerText)
+            If definition Is Nothing Then
+                For Each source In LocalReport.DataSources
+                    Dim rows = SourceRows(source)
+                    If rows Is Nothing Then Continue For
+                    Dim names = rows.Item1.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).ToList()
+                    WriteTable(sb, names, names.Select(Function(n) New KeyValuePair(Of String, String)(n, "")).ToList(), rows.Item2)
                 Next
-                Dim fields = definition.SelectNodes("//*[local-name()='Field']")
-                For Each f As XmlElement In fields
-                    Dim df = f.SelectSingleNode("*[local-name()='DataField']")
-                    Dim caption = definition.SelectSingleNode(String.Format("//*[local-name()='Textbox'][@Name='{0}_Header']//*[local-name()='Value']", f.GetAttribute("Name")))
-                    columns.Add(New KeyValuePair(Of String, String)(If(df Is Nothing, f.GetAttribute("Name"), df.InnerText), If(caption Is Nothing, f.GetAttribute("Name"), caption.InnerText)))
-                Next
+                Return sb.ToString()
             End If
-            For Each source In LocalReport.DataSources
-                Dim table As DataTable = Nothing
-                Dim rows As IEnumerable(Of DataRow) = Nothing
-                Dim value = source.Value
-                If TypeOf value Is BindingSource Then value = DirectCast(value, BindingSource).List
-                If TypeOf value Is DataTable Then
-                    table = DirectCast(value, DataTable)
-                    rows = table.Rows.Cast(Of DataRow)()
-                ElseIf TypeOf value Is DataView Then
-                    table = DirectCast(value, DataView).Table
-                    rows = DirectCast(value, DataView).Cast(Of DataRowView)().Select(Function(v) v.Row)
-                End If
-                If table Is Nothing Then Continue For
-                Dim cols = If(columns.Count > 0, columns.Where(Function(c) table.Columns.Contains(c.Key)).ToList(),
-                              table.Columns.Cast(Of DataColumn)().Select(Function(c) New KeyValuePair(Of String, String)(c.ColumnName, c.ColumnName)).ToList())
-                sb.AppendLine()
-                sb.AppendLine(String.Join(vbTab, cols.Select(Function(c) c.Value)))
-                For Each row In rows
-                    sb.AppendLine(String.Join(vbTab, cols.Select(Function(c) If(TypeOf row(c.Key) Is Date, CDate(row(c.Key)).ToShortDateString(), Convert.ToString(row(c.Key))))))
+            Dim ns As New XmlNamespaceManager(definition.NameTable)
+            ns.AddNamespace("r", definition.DocumentElement.NamespaceURI)
+            For Each t As XmlNode In definition.SelectNodes("/r:Report/r:Body/r:ReportItems/r:Textbox/r:Value", ns)
+                sb.AppendLine(t.InnerText)
+            Next
+            For Each table As XmlElement In definition.SelectNodes("//r:Table", ns)
+                Dim setName = table.SelectSingleNode("r:DataSetName", ns)
+                Dim source = LocalReport.DataSources.FirstOrDefault(Function(d) setName Is Nothing OrElse d.Name = setName.InnerText)
+                Dim rows = If(source Is Nothing, Nothing, SourceRows(source))
+                If rows Is Nothing Then Continue For
+                Dim captions = table.SelectNodes("r:Header//r:TableCell//r:Value", ns).Cast(Of XmlNode)().Select(Function(v) v.InnerText).ToList()
+                Dim fields As New List(Of KeyValuePair(Of String, String))
+                For Each box As XmlElement In table.SelectNodes("r:Details//r:TableCell//r:Textbox", ns)
+                    Dim value = box.SelectSingleNode("r:Value", ns).InnerText.Trim()
+                    Dim format = box.SelectSingleNode("r:Style/r:Format", ns)
+                    If value.StartsWith("=Fields!") AndAlso value.EndsWith(".Value") Then fields.Add(New KeyValuePair(Of String, String)(value.Substring(8, value.Length - 14), If(format Is Nothing, "", format.InnerText)))
                 Next
+                WriteTable(sb, captions, fields.Where(Function(f) rows.Item1.Columns.Contains(f.Key)).ToList(), rows.Item2)
             Next
             Return sb.ToString()
+        End Function
+
+        Private Shared Function SourceRows(ByVal source As ReportDataSource) As Tuple(Of DataTable, IEnumerable(Of DataRow))
+            Dim value = source.Value
+            If TypeOf value Is BindingSource Then value = DirectCast(value, BindingSource).List
+            If TypeOf value Is DataTable Then Return Tuple.Create(DirectCast(value, DataTable), DirectCast(value, DataTable).Rows.Cast(Of DataRow)())
+            If TypeOf value Is DataView Then Return Tuple.Create(DirectCast(value, DataView).Table, DirectCast(value, DataView).Cast(Of DataRowView)().Select(Function(v) v.Row))
+            Return Nothing
+        End Function
+
+        Private Shared Sub WriteTable(ByVal sb As Text.StringBuilder, ByVal captions As List(Of String), ByVal fields As List(Of KeyValuePair(Of String, String)), ByVal rows As IEnumerable(Of DataRow))
+            sb.AppendLine()
+            sb.AppendLine(String.Join(vbTab, captions))
+            For Each row In rows
+                sb.AppendLine(String.Join(vbTab, fields.Select(Function(f) CellText(row(f.Key), f.Value))))
+            Next
+        End Sub
+
+        Private Shared Function CellText(ByVal value As Object, ByVal format As String) As String
+            If format <> "" AndAlso TypeOf value Is IFormattable Then Return DirectCast(value, IFormattable).ToString(format, Globalization.CultureInfo.CurrentCulture)
+            If TypeOf value Is Date Then Return CDate(value).ToShortDateString()
+            Return Convert.ToString(value)
         End Function
     End Class
 

@@ -445,8 +445,10 @@ Public Class DetailsInfoPanelBase
             Try
                 Dim dr As DataRow
                 ' AddNew must come before InitializeDefaultData, because that method writes to
-                ' ParentBindingSource.Current, which is the new row only after this call.
+                ' ParentBindingSource.Current, which is the new row only once it is made current (Mono's
+                ' AddNew leaves the position where it was).
                 Dim drView As DataRowView = CType(Me.ParentBindingSource.AddNew(), DataRowView)
+                Me.ParentBindingSource.Position = Me.ParentBindingSource.IndexOf(drView)
                 dr = drView.Row
                 'Initialize data on infopanel
                 If IsNothing(id) Then
@@ -673,7 +675,7 @@ Public Class DetailsInfoPanelBase
 
         ' Nothing is written when validation fails. The result is False so callers can keep the
         ' user on the record.
-        If Me.Validate() Then
+        If Me.ValidateChildren() Then
             Dim result As Boolean
             result = Me.Persist()
             ' The currency manager is refreshed after the update so bound controls show the saved

@@ -247,10 +247,15 @@ Public Module MyGlobals
     ''' the temp folder, held until the process ends, tells whether another process runs.
     ''' </summary>
     Public Function FirstInstance(ByVal name As String) As Boolean
-        Dim fd As Integer = Mono.Unix.Native.Syscall.open(IO.Path.Combine(IO.Path.GetTempPath(), name & ".lock"), Mono.Unix.Native.OpenFlags.O_CREAT Or Mono.Unix.Native.OpenFlags.O_RDWR, Mono.Unix.Native.FilePermissions.DEFFILEMODE)
-        Dim lock As New Mono.Unix.Native.Flock With {.l_type = Mono.Unix.Native.LockType.F_WRLCK}
-        Return Mono.Unix.Native.Syscall.fcntl(fd, Mono.Unix.Native.FcntlCommand.F_SETLK, lock) = 0
+        _instanceLock = New IO.FileStream(IO.Path.Combine(IO.Path.GetTempPath(), name & ".lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+        Try
+            _instanceLock.Lock(0, 1)
+            Return True
+        Catch ex As IO.IOException
+            Return False
+        End Try
     End Function
+    Private _instanceLock As IO.FileStream
 
     Public Function MachineName() As String
         Return Environment.MachineName

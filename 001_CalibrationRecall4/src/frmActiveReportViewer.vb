@@ -97,9 +97,8 @@ Public Class frmActiveReportViewer
     Private Sub ExportPDF()
         Dim d As New SaveFileDialog
         d.Filter = "PDF (*.pdf)|*.pdf"
-        Me.DialogResult = d.ShowDialog
         ' Only an OK result writes the file; cancelling exports nothing.
-        If Me.DialogResult = Windows.Forms.DialogResult.OK Then
+        If d.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim pdf As New PdfExport()
             pdf.Export(Me.ARViewer.Document, d.FileName)
         End If
@@ -109,8 +108,7 @@ Public Class frmActiveReportViewer
     Private Sub ExportXLS()
         Dim d As New SaveFileDialog
         d.Filter = "XLS (*.xls)|*.xls"
-        Me.DialogResult = d.ShowDialog
-        If Me.DialogResult = Windows.Forms.DialogResult.OK Then
+        If d.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim xls As New XlsExport()
             xls.Export(Me.ARViewer.Document, d.FileName)
         End If

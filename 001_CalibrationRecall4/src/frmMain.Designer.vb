@@ -93,6 +93,7 @@ Partial Class frmMain
         Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuClear = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuFormNumbers = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ActiveReportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuPreferences = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuInstallationGuide = New System.Windows.Forms.ToolStripMenuItem()
         Me.ResetDemoPeriodToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -379,7 +380,7 @@ Partial Class frmMain
         '
         'mnuTools
         '
-        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCustomize, Me.mnuOptions, Me.ToolStripToolsSeparator, Me.mnuCustMaintenance, Me.mnuLocationMaintenance, Me.mnuFormNumbers, Me.mnuPreferences, Me.toolStripSeparatorToolsMenu, Me.SendMailToolStripMenuItem, Me.mnuEmailSetting, Me.LanguageToolStripMenuItem})
+        Me.mnuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCustomize, Me.mnuOptions, Me.ToolStripToolsSeparator, Me.mnuCustMaintenance, Me.mnuLocationMaintenance, Me.mnuFormNumbers, Me.ActiveReportToolStripMenuItem, Me.mnuPreferences, Me.toolStripSeparatorToolsMenu, Me.SendMailToolStripMenuItem, Me.mnuEmailSetting, Me.LanguageToolStripMenuItem})
         Me.mnuTools.Name = "mnuTools"
         resources.ApplyResources(Me.mnuTools, "mnuTools")
         Me.mnuTools.Tag = "t000049"
@@ -588,6 +589,11 @@ Partial Class frmMain
         Me.mnuFormNumbers.Tag = "t000054"
         Me.mnuFormNumbers.Text = "Setup Form Numbers..."
         '
+        'ActiveReportToolStripMenuItem
+        '
+        Me.ActiveReportToolStripMenuItem.Name = "ActiveReportToolStripMenuItem"
+        Me.ActiveReportToolStripMenuItem.Text = "Report Wizard..."
+        '
         'mnuPreferences
         '
         Me.mnuPreferences.Name = "mnuPreferences"
@@ -763,6 +769,7 @@ Partial Class frmMain
     Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuClear As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuFormNumbers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActiveReportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuPreferences As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuInstallationGuide As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ResetDemoPeriodToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -1528,7 +1528,7 @@ Partial Public Class frmMain
     ' ----------------------------------------------------
 #Region " Event Handlers "
     ' ----------------------------------------------------
-    Private Sub ActiveReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActiveReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActiveReportToolStripMenuItem.Click
 
         Dim fReportWizard As New frmReportWizard
         fReportWizard.btnBack.Enabled = False

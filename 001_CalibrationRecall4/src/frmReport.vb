@@ -29,7 +29,7 @@ Public Class frmReport
         ' sources on the viewer.
         Me.ReportViewer1.Reset()
         With Me.ReportViewer1.LocalReport
-            .ReportPath = "C:\PROJECTS\CalibrationRecall4\CalibrationRecall4\bin\Debug\Reports\GageDetails.rdlc"
+            .ReportEmbeddedResource = resourceName
 
             'For GageDetails to load the correct tblFields column (there was a display issue: some properties having default (0) displayed and not blanking correctly with Application.Properties I must add the data source here
             Dim sb1 As String

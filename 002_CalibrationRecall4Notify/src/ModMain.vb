@@ -10,10 +10,10 @@ Module ModMain
     Sub Main(args() As String)
         Dim CreatedNew As Boolean
         ' Only the first process to create this named mutex shows notices; later copies exit
-        ' silently. Mono keeps a named mutex to its own process, so a lock on a file stands in too.
-        Using mutexApp = New System.Threading.Mutex(True, "CalibrationNotifier4", CreatedNew),
-              lockFile = New IO.FileStream(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData, Environment.SpecialFolderOption.Create), "CalibrationNotifier4.lock"), IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
-            Try : lockFile.Lock(0, 1) : Catch ex As IO.IOException : CreatedNew = False : End Try
+        ' silently. Mono keeps a named mutex to its own process, so a lock on a file stands in too
+        ' (MyGlobals.FirstInstance).
+        Using mutexApp = New System.Threading.Mutex(True, "CalibrationNotifier4", CreatedNew)
+            CreatedNew = CreatedNew AndAlso CalibrationRecall4.MyGlobals.FirstInstance("CalibrationNotifier4")
             If CreatedNew Then
                 If Not args Is Nothing And args.Length > 0 Then
                     For Each str As String In args

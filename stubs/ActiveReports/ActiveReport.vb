@@ -75,15 +75,7 @@ Namespace DataDynamics.ActiveReports
     Public MustInherit Class Section
         Public Property Name As String = ""
         Public Property Height As Single
-        Public Property Visible As Boolean = True
         Public ReadOnly Property Controls As New ControlCollection
-        Public Event Format As EventHandler
-        Public Event BeforePrint As EventHandler
-
-        Friend Sub RaiseFormat()
-            RaiseEvent Format(Me, EventArgs.Empty)
-            RaiseEvent BeforePrint(Me, EventArgs.Empty)
-        End Sub
     End Class
 
     Public Class PageHeader

@@ -109,4 +109,36 @@ Friend Module TestSupport
         Return texts
     End Function
 
+    ''' <summary>
+    ''' The main window as the program starts: shown, the trial continued, the database of the settings
+    ''' opened and userName logged in. Shown, its views bind their grids and fields as a user sees them.
+    ''' </summary>
+    Friend Function ShowMain(ByVal database As String, Optional ByVal userName As String = "admin", Optional ByVal password As String = "") As frmMain
+        AppSettings.DatabasePath = database
+        AppSettings.LoggedIn = False
+        OnDialog(Of frmActivationRequired)(Sub(f)
+                                               AnswerLogin(userName, password)
+                                               f.btnCancel.PerformClick()
+                                           End Sub)
+        Dim main As frmMain = CalibrationRecall4.My.MyProject.Forms.frmMain
+        main.Show()
+        Return main
+    End Function
+
+    ''' <summary>Answers the next open or save file dialog with fileName, as typed into it.</summary>
+    Friend Sub AnswerFileDialog(ByVal fileName As String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                   If f Is Nothing Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                   Dim dialog = f.GetType().GetField("owner", flags).GetValue(f)
+                                   DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = fileName
+                                   DirectCast(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button).PerformClick()
+                               End Sub
+        timer.Start()
+    End Sub
+
 End Module
