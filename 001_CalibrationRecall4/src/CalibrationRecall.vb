@@ -62,12 +62,12 @@ Public Class Rin
 
 					Case BuiltInQueries.RINsOpen
 						If (param.Parameter <> -1) Then
-							sql = BuildQueryParameter("Closed", "is null", sql, "", "Integer")
+							sql = BuildQueryParameterIsNull("Closed", sql, True)
 						End If
 
 					Case BuiltInQueries.RINsClosed
 						If (param.Parameter <> -1) Then
-							sql = BuildQueryParameter("Closed", "is not null", sql, "", "Integer")
+							sql = BuildQueryParameterIsNull("Closed", sql, False)
 						End If
 					Case Else
 

@@ -675,9 +675,18 @@ Public Class DetailsInfoPanelBase
 
         ' Nothing is written when validation fails. The result is False so callers can keep the
         ' user on the record.
+        ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
+        ' field written back would commit, and move the row in a sorted list, by itself.
+        If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
         If Me.ValidateChildren() Then
             Dim result As Boolean
+            ' Mono's currency manager loses the current row when the save moves it in a sorted
+            ' list: the list is quiet while it is written, and the row is made current again.
+            Dim current As Object = Me.ParentBindingSource.Current
+            Me.ParentBindingSource.RaiseListChangedEvents = False
             result = Me.Persist()
+            Me.ParentBindingSource.RaiseListChangedEvents = True
+            Me.ParentBindingSource.Position = Me.ParentBindingSource.IndexOf(current)
             ' The currency manager is refreshed after the update so bound controls show the saved
             ' values.
             CType(Me.ParentBindingSource, BindingSource).CurrencyManager.Refresh()

@@ -417,6 +417,9 @@ Public Class GageIStatusDetailsInfoPanel
 
         End Select
 
+        ' The due date picker is never shown, and under Mono a binding of a control never shown
+        ' writes nothing back: the row takes the date here.
+        CurrentDataRow()("CalibrationDue") = Me.dateCalibrationDue.Value
         ' Only the codes 0 to 2 are saved. The unset marker 10 never reaches the row.
         If _CalStatus <= 2 Then
             CurrentDataRow()("CalibrationStatus") = _CalStatus

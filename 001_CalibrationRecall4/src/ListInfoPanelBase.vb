@@ -158,7 +158,11 @@ Public Class ListInfoPanelBase
         'contents in memory on the first open and attempt to display unwanted data in the grid binding.
         '
         Dim ds As DataSet = Me.GetDataSource
-        Me.DataBindingSource.DataSource = ds
+        Dim source As BindingSource = Me.DataBindingSource
+        source.DataSource = ds
+        ' Mono's grid takes no columns from a source it was bound to while empty: bind it again.
+        GridView.DataSource = Nothing
+        GridView.DataSource = source
 
         Dim fieldInfos As Dictionary(Of String, FieldInfo) = GetViewData.GetAllFields()
 

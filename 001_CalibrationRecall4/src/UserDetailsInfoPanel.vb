@@ -95,6 +95,9 @@ Public Class UserDetailsInfoPanel
         Using cpdiag As New frmChangePassword
             cpdiag.LoadDialog(ParentRecordID)
             If cpdiag.ShowDialog() = DialogResult.OK Then
+                For Each view As ViewBase In frmMain.GetViews()
+                    If view.ViewType = ViewDataBase.ViewTypes.User Then view.LoadCurrentInfoPanel()
+                Next
             End If
         End Using
     End Sub

@@ -138,15 +138,15 @@ Public Class UserView
     End Sub
 
     Private Sub btnSplitView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplitView.Click
-        Me.Splitter1.SplitPosition = CInt(Me.Height / 2)
+        Me.Splitter2.SplitPosition = CInt(Me.Height / 2)
     End Sub
 
     Private Sub btnListView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnListView.Click
-        Me.Splitter1.SplitPosition = Me.Height
+        Me.Splitter2.SplitPosition = Me.Height
     End Sub
 
     Private Sub btnDetailsView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetailsView.Click
-        Me.Splitter1.SplitPosition = 0
+        Me.Splitter2.SplitPosition = 0
     End Sub
 
 End Class

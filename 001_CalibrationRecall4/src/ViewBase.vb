@@ -268,9 +268,10 @@ Public Partial Class ViewBase
         ' name.
         _ParentBindingSource = New BindingSource(Nothing, "Table")
         ' The base designer adds no controls. When this runs from the constructor no grid exists
-        ' yet, and only later calls rebind the grid. Assigning the WithEvents field moves the
-        ' Handles handlers to the new source.
-        If GetGridView() IsNot Nothing Then GetGridView.DataSource = _ParentBindingSource
+        ' yet. The grid is bound again by RefreshData once the source holds data (Mono's grid
+        ' takes no columns from a source bound while empty). Assigning the WithEvents field moves
+        ' the Handles handlers to the new source.
+        If GetGridView() IsNot Nothing Then GetGridView.DataSource = Nothing
     End Sub
 
     Private _InfoPanels As List(Of InfoPanelBase)
@@ -845,9 +846,24 @@ Public Partial Class ViewBase
         SetStatus(Nothing)
     End Sub
 
+    ''' <summary>
+    ''' Writes the view's column layout (and the Gages view's due-within days) into the user's
+    ''' xmlData, in the form GenerateUserXMLSettings writes and RefreshData reads.
+    ''' </summary>
     Protected Friend Sub UpdateUserXMLSettings(ByVal curView As ViewBase)
-
-
+        Dim xml As XElement = Settings.GetXMLSettings(Authentication.AuthenticatedUserID, My.Settings.DatabasePath)
+        Dim grid As DataGridView = curView.GetGridView()
+        If IsNothing(xml) OrElse IsNothing(grid) Then Exit Sub
+        For Each column As DataGridViewColumn In grid.Columns
+            For Each entry In From view In xml.<view> Where view.@type = curView.ViewType.ToString From c In view.<column> Where c.@name = column.Name Select c
+                entry.SetElementValue("width", column.Width)
+                entry.SetElementValue("colposition", column.DisplayIndex)
+                entry.SetElementValue("sort", (column Is grid.SortedColumn).ToString)
+                entry.SetElementValue("order", If(column Is grid.SortedColumn, CInt(grid.SortOrder), 0))
+            Next
+        Next
+        If TypeOf curView.ViewOptions Is GageViewOptions Then xml.SetElementValue("calibrationindays", CType(curView.ViewOptions, GageViewOptions).numCalibratonDueDays.Value)
+        Settings.SaveXMLSettings(xml, Authentication.AuthenticatedUserID, My.Settings.DatabasePath)
     End Sub
 
 
@@ -1245,7 +1261,7 @@ Public Partial Class ViewBase
             If info.Type = DataGridViewHitTestType.ColumnHeader Then
                 Me.SelectedColumnIndex = info.ColumnIndex
 
-                Dim allFields As Dictionary(Of String, FieldInfo) = frmMain.GageView1.ViewDataBase.GetAllFields
+                Dim allFields As Dictionary(Of String, FieldInfo) = ViewDataBase.GetAllFields
                 ' Ensure the menu is present
                 If CM Is Nothing Then
                     CM = New ContextMenu()

@@ -406,6 +406,12 @@ Public MustInherit Class ViewDataBase
             If Not IsNothing(cmd) Then
                 newId = DataHelper.ExecuteInsertQuery(cmd)
                 row(_viewPrimaryKeyFieldName) = newId
+                ' The row takes the values the table gave the record (its defaults): under Mono a
+                ' bound number box left empty fails every validation, and so every command.
+                Dim saved As DataTable = GetRecord(newId).Tables(0)
+                For Each column As DataColumn In row.Table.Columns
+                    If saved.Rows.Count > 0 AndAlso saved.Columns.Contains(column.ColumnName) AndAlso IsDBNull(row(column)) Then row(column) = saved.Rows(0)(column.ColumnName)
+                Next
                 _NewRecordID = newId
             End If
         Catch ex As Exception
@@ -569,7 +575,8 @@ Public MustInherit Class ViewDataBase
                         [Event] = String.Format("Insert into tblHistory(GageID, EventDate, Event)  Values({0}, '{1}', '{2}')", _
                            GageID, DateTime.Now.ToShortDateString, HandleApostropheValues(strDesc))
                 End Select
-                dh.ExecuteNonQuery([Event])
+                ' A row with no status (Null) has no status event to write.
+                If changedStatus >= 0 Then dh.ExecuteNonQuery([Event])
             End If
         End If
 

@@ -267,13 +267,13 @@ Public Class WGView
     Private Sub btnSplitView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplitView.Click
         ' "/" yields a Double, and CInt rounds half to even. For example, a height of 471 gives
         ' 235.5, which becomes 236.
-        Me.Splitter1.SplitPosition = CInt(Me.Height / 2)
+        Me.Splitter2.SplitPosition = CInt(Me.Height / 2)
     End Sub
     Private Sub btnListView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnListView.Click
-        Me.Splitter1.SplitPosition = Me.Height
+        Me.Splitter2.SplitPosition = Me.Height
     End Sub
     Private Sub btnDetailsView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetailsView.Click
-        Me.Splitter1.SplitPosition = 0
+        Me.Splitter2.SplitPosition = 0
 
     End Sub
 

@@ -60,6 +60,7 @@ Public Class frmChangePassword
 
         Try
 
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
 
         Catch ex As Exception

@@ -1455,6 +1455,7 @@ Partial Public Class frmMain
 
 
     Public Sub SetViewType(ByVal ViewType As Integer)
+        _ViewType = ViewType
 
         For Each c As Control In CurrentView.Controls
             If TypeOf c Is Splitter Then

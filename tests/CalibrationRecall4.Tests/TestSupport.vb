@@ -141,4 +141,22 @@ Friend Module TestSupport
         timer.Start()
     End Sub
 
+    ''' <summary>
+    ''' AnswerFileDialog, once the dialog has stood a second: Mono's dialog deadlocks when it closes
+    ''' while it still makes the thumbnails of the folder it opened in (one with images).
+    ''' </summary>
+    Friend Sub AnswerSettledFileDialog(ByVal fileName As String)
+        Dim shownAt As Date = Nothing
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   If Not Application.OpenForms.Cast(Of Form)().Any(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible) Then Return
+                                   If shownAt = Nothing Then shownAt = Now
+                                   If (Now - shownAt).TotalMilliseconds < 1000 Then Return
+                                   timer.Stop()
+                                   timer.Dispose()
+                                   AnswerFileDialog(fileName)
+                               End Sub
+        timer.Start()
+    End Sub
+
 End Module
