@@ -28,6 +28,17 @@ Namespace Microsoft.VisualBasic.PowerPacks
             BackColor = Color.Transparent
         End Sub
 
+        ' The lines scale with the container when the form scales to its font.
+        Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each line In Shapes.OfType(Of LineShape)()
+                line.X1 = CInt(line.X1 * factor.Width)
+                line.X2 = CInt(line.X2 * factor.Width)
+                line.Y1 = CInt(line.Y1 * factor.Height)
+                line.Y2 = CInt(line.Y2 * factor.Height)
+            Next
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
             For Each line In Shapes.OfType(Of LineShape)()

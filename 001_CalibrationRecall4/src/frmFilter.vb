@@ -82,10 +82,10 @@ Public Class frmFilter
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        ' The form is hidden, not closed, so the instance keeps its state; clearing here means the
+        ' Closing a dialog shown modally keeps the instance and its state; clearing here means the
         ' next show starts empty.
         ClearAllFilters()
-        Hide()
+        Close()
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
@@ -95,8 +95,8 @@ Public Class frmFilter
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        ' Hide rather than Close keeps the chosen criteria on this instance.
-        Hide()
+        ' Closing a dialog shown modally keeps the chosen criteria on this instance.
+        Close()
     End Sub
 
     Private Sub btnClearFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearFilter.Click

@@ -1266,7 +1266,7 @@ NextFilter:
     Private Sub cmb_insRecallStatusCustodian_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmb_insRecallStatusCustodian.SelectedIndexChanged
         rdb_insRecallStatusCustodian.Checked = True
     End Sub
-    Private Sub dtp_insRecallStatusDueBefore_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtp_insRecallStatusDueBefore_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtp_insRecallStatusDueBefore.ValueChanged
         rdb_insRecallStatusDueBefore.Checked = True
     End Sub
 

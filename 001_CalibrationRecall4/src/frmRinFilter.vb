@@ -67,12 +67,12 @@ Public Class frmRinFilter
     End Sub
 
     ''' <summary>
-    ''' Hides rather than closes, so the filled combos stay for the next showing. The fields are
-    ''' cleared first so that showing starts empty.
+    ''' Closing a dialog shown modally keeps the instance and its filled combos for the next
+    ''' showing. The fields are cleared first so that showing starts empty.
     ''' </summary>
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ClearAllFilters()
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
@@ -81,8 +81,8 @@ Public Class frmRinFilter
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        ' Hides and keeps the entered values in the controls.
-        Me.Hide()
+        ' Closes and keeps the entered values in the controls.
+        Me.Close()
     End Sub
 
     Private Sub btnClearFilter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearFilter.Click

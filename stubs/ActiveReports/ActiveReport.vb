@@ -42,8 +42,6 @@ Namespace DataDynamics.ActiveReports
     Public Class Margins
         Public Property Top As Single = 1.0!
         Public Property Bottom As Single = 1.0!
-        Public Property Left As Single = 1.0!
-        Public Property Right As Single = 1.0!
     End Class
 
     Public Class SectionCollection
@@ -137,8 +135,6 @@ Namespace DataDynamics.ActiveReports
         Public Property Top As Single
         Public Property Width As Single
         Public Property Height As Single
-        Public Property Visible As Boolean = True
-        Public Property Style As String = ""
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
@@ -157,7 +153,6 @@ Namespace DataDynamics.ActiveReports
         Inherits ARControl
         Public Property Text As String = ""
         Public Property DataField As String = ""
-        Public Property OutputFormat As String = ""
     End Class
 
     Public Class Line

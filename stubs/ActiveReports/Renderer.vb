@@ -180,7 +180,7 @@ Namespace DataDynamics.ActiveReports
             Dim block As New Block With {.Row = row}
             Dim placed As New List(Of Tuple(Of Integer, Integer, String))
             Dim lineCells As New SortedDictionary(Of Integer, List(Of Tuple(Of Integer, String)))
-            For Each c In sect.Controls.Where(Function(x) x.Visible AndAlso (TypeOf x Is TextBox OrElse TypeOf x Is Label))
+            For Each c In sect.Controls.Where(Function(x) TypeOf x Is TextBox OrElse TypeOf x Is Label)
                 Dim text = Bind(rpt, c, row)
                 Dim line = CInt(Math.Floor(c.Top * LinesPerInch + 0.01))
                 Dim column = CInt(Math.Round(c.Left * CharsPerInch))
@@ -239,14 +239,7 @@ Namespace DataDynamics.ActiveReports
                 bound = True
             End If
             If bound Then
-                Dim text As String
-                If box IsNot Nothing AndAlso box.OutputFormat <> "" AndAlso TypeOf value Is IFormattable Then
-                    text = DirectCast(value, IFormattable).ToString(box.OutputFormat, CultureInfo.CurrentCulture)
-                ElseIf TypeOf value Is Date Then
-                    text = CDate(value).ToShortDateString()
-                Else
-                    text = Convert.ToString(value)
-                End If
+                Dim text = If(TypeOf value Is Date, CDate(value).ToShortDateString(), Convert.ToString(value))
                 If box IsNot Nothing Then box.Text = text Else label.Text = text
             End If
             Return If(If(box IsNot Nothing, box.Text, label.Text), "")

@@ -67,6 +67,14 @@ Friend Module TestSupport
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
+    ''' <summary>As at a first start: not logged in, a trial begun today, the Gages view.</summary>
+    Private Sub FirstStartSettings()
+        AppSettings.LoggedIn = False
+        AppSettings.Activated = False
+        AppSettings.FirstDate = Today
+        AppSettings.DefaultViewIndex = 0
+    End Sub
+
     ''' <summary>Logs userName in through frmLogin2 when it shows.</summary>
     Friend Sub AnswerLogin(ByVal userName As String, ByVal password As String, Optional ByVal beforeLogin As Action = Nothing)
         OnDialog(Of frmLogin2)(Sub(f)
@@ -84,7 +92,7 @@ Friend Module TestSupport
     ''' </summary>
     Friend Function OpenMain(ByVal database As String, Optional ByVal userName As String = "admin", Optional ByVal password As String = "", Optional ByVal beforeLogin As Action = Nothing) As frmMain
         AppSettings.DatabasePath = ""
-        AppSettings.LoggedIn = False
+        FirstStartSettings()
         Dim main As frmMain = CalibrationRecall4.My.MyProject.Forms.frmMain
         Dim load = GetType(frmMain).GetMethod("frmMain_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         load.Invoke(main, {main, EventArgs.Empty})
@@ -115,7 +123,7 @@ Friend Module TestSupport
     ''' </summary>
     Friend Function ShowMain(ByVal database As String, Optional ByVal userName As String = "admin", Optional ByVal password As String = "") As frmMain
         AppSettings.DatabasePath = database
-        AppSettings.LoggedIn = False
+        FirstStartSettings()
         OnDialog(Of frmActivationRequired)(Sub(f)
                                                AnswerLogin(userName, password)
                                                f.btnCancel.PerformClick()
