@@ -678,7 +678,9 @@ Public Class DetailsInfoPanelBase
         ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
         ' field written back would commit, and move the row in a sorted list, by itself.
         If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
-        If Me.ValidateChildren() Then
+        ' A record change saves the record left while Mono's fields still show it: they are not
+        ' validated, and so not written back, into the record now current.
+        If Me.GetView.InRecordChange OrElse Me.ValidateChildren() Then
             Dim result As Boolean
             ' Mono's currency manager loses the current row when the save moves it in a sorted
             ' list: the list is quiet while it is written, and the row is made current again.

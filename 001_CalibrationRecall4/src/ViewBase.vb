@@ -938,6 +938,7 @@ Public Partial Class ViewBase
     Private ActiveBindingIndex As Integer = -1          ' index of the last known active binding
     Private BindingReset As Boolean = False             ' flag to prevent rebinding when the current record is re-set in _parentBindingSource_PositionChanged        
     Private bAddingNew As Boolean = False               ' flag used to indicate that the _parentBindingSource is in an "AddingNew" state 
+    Friend InRecordChange As Boolean = False            ' a record change is saving the record left (under Mono the fields still show it)
 
 
     ''' <summary>Add event handling for parentBindingSource _parentbindingsource listChanged, and _ParentBindingSource_AddingNew changes.  Note that the default
@@ -987,7 +988,10 @@ Public Partial Class ViewBase
             ElseIf Not BindingReset Then 'Not bindingReset = override for SetPosition issues within the function
                 ' the position is being changed by the user as a record change.  Let's handle that now...
                 If Not IsNothing(_ParentBindingSource) And Not IsNothing(_ParentBindingSource.Current) Then
-                    If SavePendingChanges() Then 'check for pending edits: -  were they successfully saved? 
+                    InRecordChange = True
+                    Dim saved As Boolean = SavePendingChanges()
+                    InRecordChange = False
+                    If saved Then 'check for pending edits: -  were they successfully saved? 
                         If Not IsNothing(CurrentInfoPanel) Then
                             LoadCurrentInfoPanel() 'yes - safe to load the current info-panel now
                             ActiveBindingIndex = ParentBindingSource.Position ' update the active bind source

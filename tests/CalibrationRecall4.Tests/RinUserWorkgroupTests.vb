@@ -6,12 +6,6 @@ Imports CalibrationRecall4
 ''' </summary>
 Public Class RinUserWorkgroupTests
 
-    ''' <summary>The main window shown and logged in to db, as the program starts.</summary>
-    Private Shared Function Start(ByVal db As String, Optional ByVal userName As String = "admin", Optional ByVal password As String = "") As frmMain
-        AppSettings.FirstDate = Now.Date
-        Return ShowMain(db, userName, password)
-    End Function
-
     ''' <summary>Types text into a field of a panel, as a user who clicks it first.</summary>
     Private Shared Sub Type(ByVal panel As Control, ByVal field As String, ByVal text As String)
         Dim box = WinFormHelpers.FindControl(panel, field)
@@ -43,7 +37,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub RinIsAddedEditedAndSaved()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.btnNew.PerformClick()
             Dim panel = main.RinView1.RinDetailsInfoPanel1
@@ -62,10 +56,28 @@ Public Class RinUserWorkgroupTests
     End Sub
 
     <Fact>
+    Public Sub RinEditIsSavedWhenTheNextRecordIsShown()
+        Dim db = NewDatabase()
+        Exec(db, "INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1'), ('R-2')")
+        Using main = ShowMain(db)
+            main.SetView(ViewDataBase.ViewTypes.Rin)
+            Dim panel = main.RinView1.RinDetailsInfoPanel1
+            Dim texts = AnswerMessageBoxes(Sub()
+                                               Type(panel, "RINDescription", "Worn jaws")
+                                               WinFormHelpers.FindControl(panel, "Problem").Focus()
+                                               panel.BindingNavigatorMoveNextItem1.PerformClick()
+                                           End Sub)
+            Assert.Empty(texts)
+            Assert.Equal("R-2", WinFormHelpers.FindControl(panel, "RIN").Text)
+            Assert.Equal({"Worn jaws", ""}, Query(db, "SELECT RINDescription FROM tblRiskInstruments ORDER BY RIN").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DuplicateRinIsRefused()
         Dim db = NewDatabase()
         Exec(db, "INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1')")
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.btnNew.PerformClick()
             Dim panel = main.RinView1.RinDetailsInfoPanel1
@@ -82,7 +94,7 @@ Public Class RinUserWorkgroupTests
     Public Sub RinIsAddedFromAGageAndLeadsBackToIt()
         Dim db = NewDatabase()
         Exec(db, "INSERT INTO tblGages (ToolID, PartNo, Description) VALUES ('T-7', 'P-7', 'Caliper')")
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.GageView1.navBtnRINs.PerformClick()
             main.GageView1.GageRINsInfoPanel1.btnNewRIN.PerformClick()
             Assert.Same(main.RinView1, main.CurrentView)
@@ -108,7 +120,7 @@ Public Class RinUserWorkgroupTests
     Public Sub RinListIsFilteredByEachOption()
         Dim db = NewDatabase()
         Exec(db, "INSERT INTO tblRiskInstruments (RIN, RINToolID, RINPartNo, Assignee, Closed) VALUES ('R-1', 'T-1', 'P-1', 'admin', NULL), ('R-2', 'T-2', 'P-2', 'bob', '2024-01-05'), ('X-3', 'T-13', 'P-13', NULL, NULL)")
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblUsers (UserName) VALUES ('bob')")
             main.SetView(ViewDataBase.ViewTypes.Rin)
             Dim options = CType(main.RinView1.ViewOptions, RinViewOptions)
@@ -144,7 +156,7 @@ Public Class RinUserWorkgroupTests
     Public Sub RinIsDeletedAfterConfirmation()
         Dim db = NewDatabase()
         Exec(db, "INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1'), ('R-2')")
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.ParentBindingSource.Position = main.RinView1.ParentBindingSource.Find("RIN", "R-2")
             Dim texts = AnswerMessageBoxes(Sub() main.RinView1.btnDelete.PerformClick())
@@ -163,7 +175,7 @@ Public Class RinUserWorkgroupTests
         IO.File.WriteAllText(file, "measurements")
         Exec(db, "INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1')")
         Exec(db, String.Format("UPDATE tblOptions SET AttachmentsPath = '{0}'", folder))
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.navBtnAttachments.PerformClick()
             Dim panel = main.RinView1.AttachmentsInfoPanel1
@@ -190,7 +202,7 @@ Public Class RinUserWorkgroupTests
                                                                     Return If(word = "brokn", "broken", "")
                                                                 End Function
         Try
-            Using main = Start(db)
+            Using main = ShowMain(db)
                 main.SetView(ViewDataBase.ViewTypes.Rin)
                 Dim panel = main.RinView1.RinDetailsInfoPanel1
                 Type(panel, "Problem", "The jaw is brokn")
@@ -209,7 +221,7 @@ Public Class RinUserWorkgroupTests
     Public Sub UserIsAddedInAWorkgroupAndSaved()
         Dim db = NewDatabase()
         Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Inspectors', '00000000')")
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.User)
             main.UserView1.btnNew.PerformClick()
             Dim panel = main.UserView1.UserDetailsInfoPanel1
@@ -233,7 +245,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub PasswordIsSetThenChangedAndUsedAtTheNextLogin()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.User)
             Dim panel = main.UserView1.UserDetailsInfoPanel1
             OnDialog(Of frmSetPassword)(Sub(f)
@@ -253,7 +265,7 @@ Public Class RinUserWorkgroupTests
             panel.btnChangePassword.PerformClick()
         End Using
         Assert.NotEqual(MyGlobals.HashPassword("1", MyGlobals.EncryptString("first")), Query(db, "SELECT Password FROM tblUsers").Rows(0)(0))
-        Using main = Start(db, "admin", "second")
+        Using main = ShowMain(db, "admin", "second")
             Assert.True(Authentication.IsAuthenticated())
         End Using
     End Sub
@@ -261,7 +273,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub UserCannotDeleteHimself()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.User)
             Dim texts = AnswerMessageBoxes(Sub() main.UserView1.btnDelete.PerformClick())
             Assert.Contains(texts, Function(t) t.Contains("cannot delete"))
@@ -273,7 +285,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub WorkgroupIsAddedGivenAMemberAndRightsThatApplyAtHisNextLogin()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblUsers (UserName) VALUES ('bob')")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             Dim view = main.WorkgroupView1
@@ -300,7 +312,7 @@ Public Class RinUserWorkgroupTests
             access.SaveToolStripButton.PerformClick()
             Assert.StartsWith("00001100", CStr(Query(db, "SELECT Access FROM tblGroups WHERE GroupID = " & groupID).Rows(0)(0)))
         End Using
-        Using main = Start(db, "bob")
+        Using main = ShowMain(db, "bob")
             Assert.Equal("00001100", AppSettings.CurrentUserAccess)
             Assert.False(main.GageView1.btnNew.Enabled)
             Assert.True(main.RinView1.btnNew.Enabled)
@@ -311,7 +323,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub WorkgroupIsDeletedButNotTheUsersOwn()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Inspectors', '00000000')")
             Exec(db, "INSERT INTO tblUsers (UserName, GroupID) VALUES ('bob', 2)")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
@@ -331,7 +343,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub MemberIsRemovedButTheUserCannotRemoveHimself()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblUsers (UserName, GroupID) VALUES ('bob', 1)")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             main.WorkgroupView1.navBtnWGUsers.PerformClick()
@@ -351,7 +363,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub MovingTheUserToAnotherWorkgroupAsksAndBringsItsRights()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Inspectors', '00001100')")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             Dim bs = main.WorkgroupView1.ParentBindingSource
@@ -372,7 +384,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub AccessTabShowsTheRightsOfTheGroupAndSuperUserGrantsAll()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Inspectors', '10100000' || substr(replace(printf('%255s', ''), ' ', '0'), 1, 247))")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             Dim bs = main.WorkgroupView1.ParentBindingSource
@@ -392,7 +404,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub ListDetailsAndSplitLayoutsTakeEffectInTheUsersAndWorkgroupsViews()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             For Each view As ViewBase In {main.UserView1, CType(main.WorkgroupView1, ViewBase)}
                 main.SetView(view.ViewType)
                 Dim grid = view.GetGridView()
@@ -411,7 +423,7 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub ColumnLayoutIsKeptInTheUsersSettingsWhenTheViewIsLeft()
         Dim db = NewDatabase()
-        Using main = Start(db)
+        Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.gridViewRins.Columns("RINPartNo").Width = 222
             main.SetView(ViewDataBase.ViewTypes.User)
@@ -421,7 +433,7 @@ Public Class RinUserWorkgroupTests
         AppSettings.RinColumnWidth = Nothing
         AppSettings.RinColumnVisibility = Nothing
         AppSettings.RinColumnOrders = Nothing
-        Using main = Start(db)
+        Using main = ShowMain(db)
             Assert.Equal(222, main.RinView1.gridViewRins.Columns("RINPartNo").Width)
         End Using
     End Sub
