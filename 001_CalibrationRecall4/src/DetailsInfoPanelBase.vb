@@ -398,6 +398,12 @@ Public Class DetailsInfoPanelBase
         Try
             ' End edit of current record to ensure there are no pending changes
             If Me.HaveCurrentRecord() Then
+                ' Under Mono EndEdit does not write the field being typed in, as it does under .NET
+                ' (a button that saves takes no focus): it is written here. Not in a record change,
+                ' where the record it was typed into is no longer current.
+                For Each b As Binding In Me.ParentBindingSource.CurrencyManager.Bindings
+                    If Not Me.GetView.InRecordChange AndAlso CType(b.Control, Control).Focused Then b.WriteValue()
+                Next
                 ' An ArgumentException from EndEdit is ignored so that the change check still
                 ' runs. Any other exception shows a message and returns False, which stops
                 ' AddRecord.
@@ -406,6 +412,7 @@ Public Class DetailsInfoPanelBase
                 Catch ex As ArgumentException
                     ' Current record is invalid
                 End Try
+                AcceptUnchangedRows(CType(Me.ParentBindingSource.DataSource, DataSet).Tables(0))
 
                 ' The DataSource must be a DataSet. HasChanges covers every table in it, while
                 ' Persist updates only Tables(0).
@@ -675,12 +682,7 @@ Public Class DetailsInfoPanelBase
 
         ' Nothing is written when validation fails. The result is False so callers can keep the
         ' user on the record.
-        ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
-        ' field written back would commit, and move the row in a sorted list, by itself.
-        If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
-        ' A record change saves the record left while Mono's fields still show it: they are not
-        ' validated, and so not written back, into the record now current.
-        If Me.GetView.InRecordChange OrElse Me.ValidateChildren() Then
+        If Me.FieldsValidated() Then
             Dim result As Boolean
             ' Mono's currency manager loses the current row when the save moves it in a sorted
             ' list: the list is quiet while it is written, and the row is made current again.
@@ -690,8 +692,9 @@ Public Class DetailsInfoPanelBase
             Me.ParentBindingSource.RaiseListChangedEvents = True
             Me.ParentBindingSource.Position = Me.ParentBindingSource.IndexOf(current)
             ' The currency manager is refreshed after the update so bound controls show the saved
-            ' values.
-            CType(Me.ParentBindingSource, BindingSource).CurrencyManager.Refresh()
+            ' values. Not during a record change: the refresh rebuilds the rows of Mono's grid while
+            ' it is moving to a row, and the new record's values are shown next.
+            If Not Me.GetView.InRecordChange Then CType(Me.ParentBindingSource, BindingSource).CurrencyManager.Refresh()
             Return result
         Else
             Return False
@@ -699,6 +702,26 @@ Public Class DetailsInfoPanelBase
         End If
 
     End Function
+
+    ''' <summary>Validates the fields, which writes their values into the current record.</summary>
+    Private Function FieldsValidated() As Boolean
+        ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
+        ' field written back would commit, and move the row in a sorted list, by itself.
+        If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
+        ' A record change saves the record left while Mono's fields still show it: they are not
+        ' validated, and so not written back, into the record now current.
+        Return Me.GetView.InRecordChange OrElse Me.ValidateChildren()
+    End Function
+
+    ''' <summary>
+    ''' Mono's bindings write each field back when it is validated, unchanged ones too (a null as
+    ''' ""). A row whose values all read as they were loaded holds no change, and is not saved.
+    ''' </summary>
+    Private Shared Sub AcceptUnchangedRows(ByVal table As DataTable)
+        For Each row As DataRow In table.Rows
+            If row.RowState = DataRowState.Modified AndAlso table.Columns.Cast(Of DataColumn).All(Function(c) row(c, DataRowVersion.Original).ToString = row(c).ToString) Then row.AcceptChanges()
+        Next
+    End Sub
 
     Private Function Persist() As Boolean
         Try
@@ -709,6 +732,7 @@ Public Class DetailsInfoPanelBase
             ' update.
             Me.ParentBindingSource.EndEdit()
             table = CType(Me.ParentBindingSource.DataSource, DataSet).Tables(0)
+            AcceptUnchangedRows(table)
             result = Me.GetViewData.Update(table)
 
             Return result

@@ -94,11 +94,7 @@ Public Class UserDetailsInfoPanel
     Private Sub ChangePasswordButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangePassword.Click
         Using cpdiag As New frmChangePassword
             cpdiag.LoadDialog(ParentRecordID)
-            If cpdiag.ShowDialog() = DialogResult.OK Then
-                For Each view As ViewBase In frmMain.GetViews()
-                    If view.ViewType = ViewDataBase.ViewTypes.User Then view.LoadCurrentInfoPanel()
-                Next
-            End If
+            If cpdiag.ShowDialog() = DialogResult.OK Then ReloadUserViews()
         End Using
     End Sub
 
@@ -114,15 +110,24 @@ Public Class UserDetailsInfoPanel
             SavePendingChanges()
             If ParentRecordID <> 0 Then spdiag.LoadDialog(ParentRecordID)
 
-            If spdiag.ShowDialog() = DialogResult.OK Then
-                ' User views reload their info panels so the Set/Change buttons reflect the new
-                ' password.
-                For Each view As ViewBase In frmMain.GetViews()
-                    If view.ViewType = ViewDataBase.ViewTypes.User Then view.LoadCurrentInfoPanel()
-                Next
-            End If
+            If spdiag.ShowDialog() = DialogResult.OK Then ReloadUserViews()
 
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' User views read the users again, so that a later save of this user does not write the old
+    ''' password back, and reload their info panels so the Set/Change buttons reflect the new one.
+    ''' </summary>
+    Private Sub ReloadUserViews()
+        Dim id As Integer = ParentRecordID
+        For Each view As ViewBase In frmMain.GetViews()
+            If view.ViewType = ViewDataBase.ViewTypes.User Then
+                view.RefreshData()
+                view.ParentBindingSource.Position = view.ParentBindingSource.Find("UserID", id)
+                view.LoadCurrentInfoPanel()
+            End If
+        Next
     End Sub
 
     Public Overrides Sub CustomControlsAddComplete()

@@ -960,6 +960,9 @@ Public Partial Class ViewBase
             ' comes right before the position change.
             BindingIndex = -1
         End If
+        ' Mono's list announces a record added by AddNew again when its adding ends, and Mono's grid
+        ' then lists it twice: the second row, the grid's last, is taken off.
+        If e.ListChangedType = ListChangedType.ItemAdded AndAlso GetGridView() IsNot Nothing AndAlso GetGridView.Rows.Count > _ParentBindingSource.Count Then GetGridView.Rows.RemoveAt(GetGridView.Rows.Count - 1)
     End Sub
 
     Public Sub parentBindingSource_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles _ParentBindingSource.PositionChanged

@@ -238,7 +238,11 @@ Public Class frmCustodianMaintenance
             SelectedCustodian("Custodian") = ModifiedCustodian
             SelectedCustodian("EmailID") = ModifyEmailID
             SelectedCustodian.EndEdit()
+            ' A rename reaches the gages that have it: the Gages view saves its edits first, and reads
+            ' the gages again after.
+            My.Forms.frmMain.GageView1.SavePendingChanges()
             CompleteSave()
+            My.Forms.frmMain.GageView1.RefreshData()
             If ListBoxCustodians.Items.Count <> 0 Then
                 ' The list is sorted, so a renamed row can move and its index has to be looked up
                 ' again by name.

@@ -221,7 +221,11 @@ Public Class frmLocationMaintenance
             SelectedLocation("Location") = ModifiedLocation
             SelectedLocation.EndEdit()
 
+            ' A rename reaches the gages that have it: the Gages view saves its edits first, and reads
+            ' the gages again after.
+            My.Forms.frmMain.GageView1.SavePendingChanges()
             CompleteSave()
+            My.Forms.frmMain.GageView1.RefreshData()
 
             If ListBoxLocations.Items.Count <> 0 Then
                 ' The sorted list reorders after a rename, so the row is found again by its new

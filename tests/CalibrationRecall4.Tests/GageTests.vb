@@ -268,6 +268,65 @@ Public Class GageTests
     End Sub
 
     <Fact>
+    Public Sub AfterASaveEveryGageIsListedAndAnotherRowCanBeClickedOrNavigatedTo()
+        Dim db = GageDatabase()
+        Using main = Start(db)
+            Dim v = main.GageView1
+            Dim grid = v.GridViewGages
+            Dim p = v.GageDetailsInfoPanel1
+            Dim clickRow = Sub(row As Integer)
+                               Dim cell = grid.GetCellDisplayRectangle(grid.Columns("ToolID").Index, row, False)
+                               grid.Select()
+                               Click(grid, MouseButtons.Left, New Drawing.Point(cell.X + 5, cell.Y + 5))
+                               Application.DoEvents()
+                           End Sub
+            v.btnSplitView.PerformClick()
+            clickRow(1)
+            Field(p, "Description").Text = "Outside micrometer"
+            p.SaveToolStripButton.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("T-1,T-2,T-3", ToolIDs(v))
+            clickRow(2)
+            Assert.Equal("T-3", Field(p, "ToolID").Text)
+            ' An edit left unsaved is saved by the record change.
+            Field(p, "Description").Focus()
+            Field(p, "Description").Text = "Gage block"
+            clickRow(0)
+            Assert.Equal("T-1", Field(p, "ToolID").Text)
+            Assert.Equal(0, grid.CurrentCell.RowIndex)
+            Assert.Equal("Gage block", Scalar(db, "SELECT Description FROM tblGages WHERE ToolID = 'T-3'"))
+            p.BindingNavigatorMoveNextItem1.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("T-2", Field(p, "ToolID").Text)
+            Assert.Equal(1, grid.CurrentCell.RowIndex)
+            Assert.Equal("T-1,T-2,T-3", ToolIDs(v))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewGagesAreListedOnceAfterATabClickOrARecordChange()
+        Dim db = NewDatabase()
+        Using main = Start(db)
+            Dim v = main.GageView1
+            Dim grid = v.GridViewGages
+            Dim painted = Sub()
+                              Using bitmap As New Bitmap(grid.Width, grid.Height)
+                                  grid.DrawToBitmap(bitmap, New Rectangle(Point.Empty, grid.Size))
+                              End Using
+                          End Sub
+            v.btnNew.PerformClick()
+            v.navBtnDetails.PerformClick()
+            painted()
+            Assert.Equal("000001", ToolIDs(v))
+            v.btnNew.PerformClick()
+            v.GageDetailsInfoPanel1.BindingNavigatorMoveFirstItem1.PerformClick()
+            painted()
+            Assert.Equal("000001,000002", ToolIDs(v))
+            Assert.Equal(2, CInt(Scalar(db, "SELECT COUNT(*) FROM tblGages")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DuplicateToolIdIsRefused()
         Dim db = GageDatabase()
         Using main = Start(db)

@@ -52,6 +52,7 @@ Public Class MaintenanceTests
         Using main = StartMain(NewDatabase())
             main.Gage.Custodian.InsertCustodian("Bob", "bob@example.org")
             main.Gage.DataHelper.ExecuteNonQuery("INSERT INTO tblGages (ToolID, Custodian) VALUES ('T1', 'Bob')")
+            main.GageView1.RefreshData()
             OnDialog(Of frmCustodianMaintenance)(Sub(f)
                                                      f.txtNewCustodian.Text = "Carl"
                                                      f.txtEmailID.Text = "carl@example.org"
@@ -64,6 +65,10 @@ Public Class MaintenanceTests
             main.mnuCustMaintenance.PerformClick()
             Assert.Equal({"Robert"}, Column(main.Gage.DataHelper, "SELECT Custodian FROM tblGages"))
             Assert.Equal({"Carl", "Robert"}, Column(main.Gage.DataHelper, "SELECT Custodian FROM tblCustodians ORDER BY Custodian"))
+            ' The Gages view shows the stored name, and its record, unedited, is not written back.
+            Assert.Equal("Robert", CType(main.GageView1.ParentBindingSource.Current, DataRowView)("Custodian"))
+            CType(main.GageView1.ViewOptions, GageViewOptions).optionAll.PerformClick()
+            Assert.Equal({"Robert"}, Column(main.Gage.DataHelper, "SELECT Custodian FROM tblGages"))
         End Using
     End Sub
 

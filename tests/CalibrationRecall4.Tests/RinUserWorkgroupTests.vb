@@ -271,6 +271,40 @@ Public Class RinUserWorkgroupTests
     End Sub
 
     <Fact>
+    Public Sub ASetPasswordIsNotOverwrittenByTheUsersView()
+        Dim db = NewDatabase()
+        Using main = ShowMain(db)
+            main.SetView(ViewDataBase.ViewTypes.User)
+            Dim panel = main.UserView1.UserDetailsInfoPanel1
+            OnDialog(Of frmSetPassword)(Sub(f)
+                                            f.txtNewPassword.Text = "first"
+                                            f.txtVerifyPassword.Text = "first"
+                                            f.btnOK.PerformClick()
+                                        End Sub)
+            panel.btnSetPassword.PerformClick()
+            Type(panel, "Email", "admin@example.com")
+            main.SetView(ViewDataBase.ViewTypes.Workgroup)
+            Assert.Equal("admin@example.com", Query(db, "SELECT Email FROM tblUsers").Rows(0)(0))
+        End Using
+        Using main = ShowMain(db, "admin", "first")
+            Assert.True(Authentication.IsAuthenticated())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheFieldBeingTypedInIsSavedBySetPassword()
+        Dim db = NewDatabase()
+        Using main = ShowMain(db)
+            main.SetView(ViewDataBase.ViewTypes.User)
+            Dim panel = main.UserView1.UserDetailsInfoPanel1
+            Type(panel, "Title", "Inspector")
+            OnDialog(Of frmSetPassword)(Sub(f) f.btnCancel.PerformClick())
+            panel.btnSetPassword.PerformClick()
+            Assert.Equal("Inspector", Query(db, "SELECT Title FROM tblUsers").Rows(0)(0))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UserCannotDeleteHimself()
         Dim db = NewDatabase()
         Using main = ShowMain(db)
