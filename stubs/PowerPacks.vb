@@ -28,6 +28,12 @@ Namespace Microsoft.VisualBasic.PowerPacks
             BackColor = Color.Transparent
         End Sub
 
+        ' The container lies behind the form's other controls: they show and take their clicks.
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            SendToBack()
+        End Sub
+
         ' The lines scale with the container when the form scales to its font.
         Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
             MyBase.ScaleControl(factor, specified)

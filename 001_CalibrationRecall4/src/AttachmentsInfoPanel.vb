@@ -109,7 +109,7 @@ Public Class AttachmentsInfoPanel
                     Throw New Exception(String.Format(LanguageSupport.GetText("t000323"), vbCrLf, relPath))
                 End If
                 ' Opening a file path starts the program associated with its file type.
-                System.Diagnostics.Process.Start(relPath)
+                Web.OpenWithDesktop(relPath)
                 Exit Sub
             Catch ex As Exception
                 MsgBox(ex.Message)

@@ -14,7 +14,7 @@ Public Class HelpManager
                 Throw New Exception(LanguageSupport.GetText("t000130"))
             End If
 
-            System.Diagnostics.Process.Start(strHelpPath)
+            Web.OpenWithDesktop(strHelpPath)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try

@@ -23,16 +23,18 @@ Public NotInheritable Class MessageBoxManager
         If _watch IsNot Nothing Then _watch.Stop()
     End Sub
 
-    ' A message box is a form whose buttons close it with a dialog result: give each its text.
+    ' Mono's message box is a form whose buttons carry no dialog result of their own (Yes has
+    ' none, No has Cancel's): a button's role is the text Mono gave it, kept in its Tag.
     Private Shared Sub Relabel(ByVal sender As Object, ByVal e As EventArgs) Handles _watch.Tick
         For Each f As Form In Application.OpenForms
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             For Each b As Button In f.Controls.OfType(Of Button)()
-                Select Case b.DialogResult
-                    Case DialogResult.OK : b.Text = OK
-                    Case DialogResult.Cancel : b.Text = Cancel
-                    Case DialogResult.Yes : b.Text = Yes
-                    Case DialogResult.No : b.Text = No
+                If b.Tag Is Nothing Then b.Tag = b.Text
+                Select Case CStr(b.Tag)
+                    Case "OK" : b.Text = OK
+                    Case "Cancel" : b.Text = Cancel
+                    Case "Yes" : b.Text = Yes
+                    Case "No" : b.Text = No
                 End Select
             Next
         Next

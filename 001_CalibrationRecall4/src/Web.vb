@@ -11,11 +11,28 @@ Public Class Web
     Private Const Activating_Product As String = "Calibration Recall 4"
 
     Public Shared Sub OpenContactUsPage()
-        Process.Start(Contact_Us)
+        OpenWithDesktop(Contact_Us)
     End Sub
 
     Public Shared Sub OpenTechSupportPage()
-        Process.Start(Tech_Support)
+        OpenWithDesktop(Tech_Support)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a URL or a file with the program the desktop has for it. Under Mono, Process.Start of
+    ''' a URL or a document finds none, so the desktop's opener (xdg-open) is started with it. A
+    ''' failure is shown, as HelpManager shows one.
+    ''' </summary>
+    Public Shared Sub OpenWithDesktop(ByVal target As String)
+        Try
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start(New ProcessStartInfo("xdg-open", """" & target & """") With {.UseShellExecute = False})
+            Else
+                Process.Start(target)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Public Shared Function ActivateProduct(ProductKey As String, EmailAddress As String) As String

@@ -132,7 +132,7 @@ Partial Class frmActivate
         Me.llActivateByPhone.TabStop = True
         Me.llActivateByPhone.Tag = "t000146"
         Me.llActivateByPhone.Text = "Activate by Phone"
-        Me.llActivateByPhone.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.llActivateByPhone.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.llActivateByPhone.UseCompatibleTextRendering = True
         '
         'frmActivate

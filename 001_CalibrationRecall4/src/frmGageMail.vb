@@ -91,7 +91,7 @@ Public Class frmGageMail
 
         Try
 
-            Process.Start(String.Format("mailto:{0}?subject={1}&body={2}", WinFormHelpers.FormatMailToArgument(txtTO.Text), WinFormHelpers.FormatMailToArgument(txtSubject.Text), WinFormHelpers.FormatMailToArgument(txtBody.Text)))
+            Web.OpenWithDesktop(String.Format("mailto:{0}?subject={1}&body={2}", WinFormHelpers.FormatMailToArgument(txtTO.Text), WinFormHelpers.FormatMailToArgument(txtSubject.Text), WinFormHelpers.FormatMailToArgument(txtBody.Text)))
         Catch ex As Exception
         End Try
     End Sub

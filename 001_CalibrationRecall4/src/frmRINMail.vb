@@ -56,9 +56,8 @@ Public Class frmRINMail
     'This module invokes the clients computer mail client if available
     Private Sub btnSendViaOL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendViaOL.Click
         Try
-            ' Any failure, such as no program handling mailto, is discarded, so the click does
-            ' nothing.
-            Process.Start(String.Format("mailto:{0}?subject={1}&body={2}", FormatMailToArgument(txtTo.Text), FormatMailToArgument(txtSubject.Text), FormatMailToArgument(txtBody.Text)))
+            ' A failure, such as no program handling mailto, is shown by OpenWithDesktop.
+            Web.OpenWithDesktop(String.Format("mailto:{0}?subject={1}&body={2}", FormatMailToArgument(txtTo.Text), FormatMailToArgument(txtSubject.Text), FormatMailToArgument(txtBody.Text)))
         Catch ex As Exception
 
         End Try

@@ -110,7 +110,7 @@ Partial Class frmResetTrialMode
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(80, 25)
         Me.btnCancel.TabIndex = 5
-        Me.btnCancel.Tag = "t000107"
+        Me.btnCancel.Tag = "t000002"
         Me.btnCancel.Text = "Cancel"
         '
         'frmResetTrialMode

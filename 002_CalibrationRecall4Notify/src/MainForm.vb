@@ -47,7 +47,10 @@ Public Class MainForm
         ExitToolStripMenuItem.Enabled = True
     End Sub
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
-        Application.Exit()
+        ' Under Mono the tray icon's finalizer throws once the message loop has ended, and a program
+        ' started by Launch keeps the process waiting: the icon is taken off and the process ends now.
+        niNotification.Dispose()
+        Environment.Exit(0)
     End Sub
     Private Sub OptionsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OptionsToolStripMenuItem.Click
         Dim frmOptions As New Options

@@ -47,14 +47,6 @@ Public Class ReportTests
         Return report.First(Function(c) c(0) = first)
     End Function
 
-    ''' <summary>
-    ''' The window brought to the front, as its user does: frmReport renders then. (Mono raises
-    ''' Activated only under a window manager, which Xvfb lacks.)
-    ''' </summary>
-    Private Shared Sub Activate(ByVal f As Form)
-        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
-    End Sub
-
     Private Shared Function ToolbarItem(ByVal f As Form, ByVal menu As String, ByVal item As String) As ToolStripItem
         Return AllControls(f).OfType(Of ToolStrip)().SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownButton)()).First(Function(b) b.Text = menu).DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = item)
     End Function
@@ -118,7 +110,10 @@ Public Class ReportTests
     <Fact>
     Public Sub CertificateCarriesTheGageAndWhatTheUserTyped()
         Using main = ShowMain(ReportDatabase())
+            Dim previewOnTop As Boolean
             OnDialog(Of frmCertificate)(Sub(f)
+                                            ' The lines' container lies behind the fields and buttons.
+                                            previewOnTop = f.GetChildAtPoint(f.btnPreview.Location + New Size(5, 5)) Is f.btnPreview
                                             f.txt_temprature.Text = "21 C"
                                             f.txt_humidity.Text = "40 %"
                                             f.txt_performedby.Text = "Carl"
@@ -127,6 +122,7 @@ Public Class ReportTests
                                             f.btnCancel.PerformClick()
                                         End Sub)
             main.GageView1.CertficateOfCalibrationCurrentRecordToolStripMenuItem.PerformClick()
+            Assert.True(previewOnTop)
             Dim report = ShownReport()
             Assert.Equal({"Tool ID", "T-100"}, Row(report, "Tool ID"))
             Assert.Equal({"Gauge blocks set 3"}, report(report.FindIndex(Function(c) c(0) = LanguageSupport.GetText("t000416")) + 1))
@@ -154,7 +150,6 @@ Public Class ReportTests
             main.GageView1.GetGridView.Columns("Description").Visible = False
             Dim shown As String() = Nothing
             OnDialog(Of frmReport)(Sub(f)
-                                       Activate(f)
                                        shown = AllControls(f).OfType(Of TextBox)().Single().Lines
                                        f.Close()
                                    End Sub)
@@ -259,12 +254,8 @@ Public Class ReportTests
     <Fact>
     Public Sub UserReportNamesTheResourceItCannotRead()
         Using main = OpenMain(NewDatabase())
-            Dim message As Func(Of String) = Nothing
-            OnDialog(Of frmReport)(Sub(f)
-                                       message = OnMessageBox()
-                                       Activate(f)
-                                       f.Close()
-                                   End Sub)
+            Dim message = OnMessageBox()
+            OnDialog(Of frmReport)(Sub(f) f.Close())
             main.Gage.Reports.ShowReport("UserList.rdlc", main.Gage.DataHelper.ExecuteDataset("SELECT * FROM tblUsers"), Nothing)
             Assert.Contains("'CalibrationRecall4.UserList.rdlc'", message())
         End Using
