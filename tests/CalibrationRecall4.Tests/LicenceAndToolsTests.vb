@@ -94,12 +94,25 @@ Public Class LicenceAndToolsTests
                 Assert.Equal("de-DE", SharedSettings.Value("lang"))
                 Assert.Equal("15.12.2026", New Date(2026, 12, 15).ToShortDateString())
                 Assert.Equal("de-DE", Language.GetSingleTonInstace.CurrentCulture.Name)
-                ' No German texts are written: the neutral English ones stand in.
-                Assert.Equal("Calibration Recall", LanguageSupport.GetText("t000003"))
+                Assert.Equal("&Datei", LanguageSupport.GetText("t000013"))
             End Using
         Finally
             MyGlobals.UpdateLangauge("en-US")
         End Try
+        Assert.Equal("&File", LanguageSupport.GetText("t000013"))
+    End Sub
+
+    <Fact>
+    Public Sub EachLanguageOfTheMenuHasEveryTextAndTheBuildShipsTheHelpFile()
+        Dim resources As New Resources.ResourceManager("CalibrationRecall4.applang", GetType(frmMain).Assembly)
+        Dim keys = Function(culture As Globalization.CultureInfo) resources.GetResourceSet(culture, True, False).Cast(Of DictionaryEntry)().Select(Function(e) CStr(e.Key)).OrderBy(Function(k) k).ToList()
+        Dim neutral = keys(Globalization.CultureInfo.InvariantCulture)
+        For Each culture In {"ar-BH", "de-DE", "es-ES", "fr-FR", "hi-IN", "ja-JP", "pt-BR", "ru-RU", "zh-CN", "he-IL"}
+            Assert.Equal(neutral, keys(New Globalization.CultureInfo(culture)))
+        Next
+        ' The program's own build folder, as the tests' folder sits in the same layout.
+        Dim program = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "..", "001_CalibrationRecall4", "src", "bin", "Debug", "net48")
+        Assert.Equal("ITSF", IO.File.ReadAllText(IO.Path.Combine(program, "Manual.chm")).Substring(0, 4))
     End Sub
 
     <Fact>
