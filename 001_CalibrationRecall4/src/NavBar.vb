@@ -60,6 +60,8 @@ Public Class NavBar    ' it hold view options which are user options panels
         RinStackButton.Tag = New NavPanelView(ViewDataBase.ViewTypes.Rin, "RIN", String.Empty, RinViewOptions1)
         UserStackButton.Tag = New NavPanelView(ViewDataBase.ViewTypes.User, "User", String.Empty, UserViewOptions1)
         WorkGroupStackButton.Tag = New NavPanelView(ViewDataBase.ViewTypes.Workgroup, "Workgroup", String.Empty, WorkgroupViewOptions1)
+        ' The Reports view has no button on the bar: View > Reports selects it through a hidden one.
+        stackStrip.Items.Add(New ToolStripButton With {.Visible = False, .Tag = New NavPanelView(ViewDataBase.ViewTypes.Reports, "Reports", String.Empty, ReportsViewOptions1)})
 
         GageStackButton.Text = LanguageSupport.GetText("t000044")
         RinStackButton.Text = LanguageSupport.GetText("t000045")

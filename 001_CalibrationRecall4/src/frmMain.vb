@@ -510,7 +510,7 @@ Partial Public Class frmMain
             Case "mnuViewWorkGroups"
                 If CurrentView.Name <> "WorkgroupView1" Then SetView(ViewDataBase.ViewTypes.Workgroup)
             Case "mnuViewReports"
-                ReportsView1.BringToFront()
+                If CurrentView.Name <> "ReportsView1" Then SetView(ViewDataBase.ViewTypes.Reports)
 
             Case "mnuSplitView"
                 SetViewType(1)

@@ -261,4 +261,21 @@ Public Class ReportTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReportsViewListsTheRowsOfTheViewOfTheChosenReport()
+        Using main = ShowMain(ReportDatabase())
+            main.mnuViewReports.PerformClick()
+            Dim options = main.NavBar1.ReportsViewOptions1
+            Assert.Same(main.ReportsView1, main.CurrentView())
+            Dim grid = Function() CType(main.ReportsView1.Controls.OfType(Of TableLayoutPanel)().Last().GetControlFromPosition(0, 1), DataGridView)
+            Dim firstCells = Function(column As String) String.Join(",", grid().Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(column).Value)))
+            options.comboReports.SelectedIndex = options.comboReports.FindStringExact("Risk Instrument Notification")
+            Assert.Equal("R-1", firstCells("RIN"))
+            options.comboReports.SelectedIndex = options.comboReports.FindStringExact("Calibration Overdue Report")
+            Assert.Equal("T-100,T-200,T-300,T-400", firstCells("ToolID"))
+            main.mnuViewGages.PerformClick()
+            Assert.Same(main.GageView1, main.CurrentView())
+        End Using
+    End Sub
+
 End Class

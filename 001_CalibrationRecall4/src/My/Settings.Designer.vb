@@ -272,7 +272,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("255, 192, 192")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("192, 0, 0")>  _
         Public Property OverDueColor() As Global.System.Drawing.Color
             Get
                 Return CType(Me("OverDueColor"),Global.System.Drawing.Color)
@@ -284,7 +284,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("255, 255, 192")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("204, 102, 0")>  _
         Public Property ComingDueColor() As Global.System.Drawing.Color
             Get
                 Return CType(Me("ComingDueColor"),Global.System.Drawing.Color)
