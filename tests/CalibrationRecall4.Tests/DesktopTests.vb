@@ -1,8 +1,8 @@
 Imports CalibrationRecall4
 
 ''' <summary>
-''' What the program hands to the desktop and shows of its own dialogs: URLs and files opened with
-''' the desktop's opener, message box buttons, the certificate form, the notifier's Exit.
+''' What the program hands to the desktop and how its dialogs answer a user: URLs opened with the
+''' desktop's opener, the phone activation link, message box buttons.
 ''' </summary>
 Public Class DesktopTests
 
@@ -10,7 +10,7 @@ Public Class DesktopTests
     ''' Puts a fake xdg-open first on PATH that writes its arguments to a file, runs action, and
     ''' returns what the opener was given (waiting for it a few seconds).
     ''' </summary>
-    Private Shared Function OpenedBy(ByVal action As Action) As String
+    Friend Shared Function OpenedBy(ByVal action As Action) As String
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "cr4tests", Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Dim record = IO.Path.Combine(folder, "opened.txt")
@@ -32,24 +32,9 @@ Public Class DesktopTests
     End Function
 
     <Fact>
-    Public Sub HelpLinksAndAttachmentsOpenWithTheDesktopsOpener()
-        Dim db = NewDatabase()
-        Dim folder = IO.Path.Combine(IO.Path.GetDirectoryName(db), "attachments")
-        IO.Directory.CreateDirectory(folder)
-        Dim file = IO.Path.Combine(IO.Path.GetDirectoryName(db), "report.txt")
-        IO.File.WriteAllText(file, "measurements")
-        Call New DataHelper(db).ExecuteNonQuery("INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1')")
-        Call New DataHelper(db).ExecuteNonQuery(String.Format("UPDATE tblOptions SET AttachmentsPath = '{0}'", folder))
-        Using main = ShowMain(db)
+    Public Sub HelpLinksOpenWithTheDesktopsOpener()
+        Using main = ShowMain(NewDatabase())
             Assert.StartsWith("http", OpenedBy(Sub() main.mnuTechnicalSupport.PerformClick()))
-            main.SetView(ViewDataBase.ViewTypes.Rin)
-            main.RinView1.navBtnAttachments.PerformClick()
-            Dim panel = main.RinView1.AttachmentsInfoPanel1
-            AnswerSettledFileDialog(file)
-            panel.btnAdd.PerformClick()
-            Dim opened As String = Nothing
-            Assert.Empty(AnswerMessageBoxes(Sub() opened = OpenedBy(Sub() panel.btnView.PerformClick())))
-            Assert.Equal(IO.Path.Combine(folder, "Rin", "1", "report.txt"), opened)
         End Using
     End Sub
 

@@ -184,6 +184,10 @@ Public Class RinUserWorkgroupTests
             Dim stored = IO.Path.Combine(folder, "Rin", "1", "report.txt")
             Assert.Equal("measurements", IO.File.ReadAllText(stored))
             Assert.Equal(1, panel.gridViewAttachments.Rows.Count)
+            ' View hands the stored file to the desktop's opener.
+            Dim opened As String = Nothing
+            Assert.Empty(AnswerMessageBoxes(Sub() opened = DesktopTests.OpenedBy(Sub() panel.btnView.PerformClick())))
+            Assert.Equal(stored, opened)
 
             AnswerMessageBoxes(Sub() panel.btnDelete.PerformClick())
             Assert.False(IO.File.Exists(stored))
