@@ -682,7 +682,12 @@ Public Class DetailsInfoPanelBase
 
         ' Nothing is written when validation fails. The result is False so callers can keep the
         ' user on the record.
-        If Me.FieldsValidated() Then
+        ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
+        ' field written back would commit, and move the row in a sorted list, by itself.
+        If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
+        ' A record change saves the record left while Mono's fields still show it: they are not
+        ' validated, and so not written back, into the record now current.
+        If Me.GetView.InRecordChange OrElse Me.ValidateChildren() Then
             Dim result As Boolean
             ' Mono's currency manager loses the current row when the save moves it in a sorted
             ' list: the list is quiet while it is written, and the row is made current again.
@@ -701,16 +706,6 @@ Public Class DetailsInfoPanelBase
 
         End If
 
-    End Function
-
-    ''' <summary>Validates the fields, which writes their values into the current record.</summary>
-    Private Function FieldsValidated() As Boolean
-        ' Under Mono neither the bindings nor Validate() start an edit of the current row, so each
-        ' field written back would commit, and move the row in a sorted list, by itself.
-        If TypeOf Me.ParentBindingSource.Current Is DataRowView Then CType(Me.ParentBindingSource.Current, DataRowView).BeginEdit()
-        ' A record change saves the record left while Mono's fields still show it: they are not
-        ' validated, and so not written back, into the record now current.
-        Return Me.GetView.InRecordChange OrElse Me.ValidateChildren()
     End Function
 
     ''' <summary>
