@@ -592,21 +592,25 @@ Partial Class frmMain
         'ActiveReportToolStripMenuItem
         '
         Me.ActiveReportToolStripMenuItem.Name = "ActiveReportToolStripMenuItem"
+        Me.ActiveReportToolStripMenuItem.Tag = "t002015"
         Me.ActiveReportToolStripMenuItem.Text = "Report Wizard..."
         '
         'mnuPreferences
         '
         Me.mnuPreferences.Name = "mnuPreferences"
+        Me.mnuPreferences.Tag = "t002016"
         Me.mnuPreferences.Text = "Preferences..."
         '
         'mnuInstallationGuide
         '
         Me.mnuInstallationGuide.Name = "mnuInstallationGuide"
+        Me.mnuInstallationGuide.Tag = "t002017"
         Me.mnuInstallationGuide.Text = "Installation Guide..."
         '
         'ResetDemoPeriodToolStripMenuItem
         '
         Me.ResetDemoPeriodToolStripMenuItem.Name = "ResetDemoPeriodToolStripMenuItem"
+        Me.ResetDemoPeriodToolStripMenuItem.Tag = "t002018"
         Me.ResetDemoPeriodToolStripMenuItem.Text = "Reset Demo Period..."
         '
         'StatusStrip1
