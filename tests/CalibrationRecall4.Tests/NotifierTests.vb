@@ -84,6 +84,26 @@ Public Class NotifierTests
     End Sub
 
     <Fact>
+    Public Sub ExitFromTheTrayMenuEndsTheNotifierAtOnce()
+        ' trayer is a system tray on the test display: the icon and its menu show as a user sees them.
+        Dim tray = Process.Start(New ProcessStartInfo("trayer", "--edge top --align left --widthtype pixel --width 200 --height 32") With {.UseShellExecute = False})
+        Dim notifier = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "CalibrationRecall4Notify.exe") & """ ManualStartup") With {.UseShellExecute = False})
+        Dim xdotool = Sub(args As String) Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+        Try
+            Threading.Thread.Sleep(5000)
+            xdotool("mousemove 12 14 click 3")
+            Threading.Thread.Sleep(1500)
+            ' Exit is the menu's fourth item, under the icon.
+            xdotool("mousemove 60 93 click 1")
+            Assert.True(notifier.WaitForExit(5000))
+            Assert.Equal(0, notifier.ExitCode)
+        Finally
+            If Not notifier.HasExited Then notifier.Kill()
+            tray.Kill()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MinuteCheckShowsTheAlertIconWhileGagesAreDue()
         Using f = StartNotifier(DatabaseWithGages(-3, 30))
             Invoke(f, "tmrNotification_Tick", EventArgs.Empty)
