@@ -3,8 +3,8 @@
 # server for the mail tests, pdftotext for the report tests, chmcmd (fp-utils) that builds the help
 # file and a CHM viewer (xchm) for the desktop's opener, Liberation Sans for the fonts the forms
 # name, a system tray (trayer) and xdotool with which the notifier test clicks its tray menu, and
-# under CommonApplicationData (/usr/share under Mono) the spell-check dictionary folder at the path LanguageSupport.vb names and
-# the e-mail templates at the path EmailTemplateProcessor.vb names.
+# under CommonApplicationData (/usr/share under Mono) the spell-check dictionary folder at the path
+# LanguageSupport.vb names and the e-mail templates at the path EmailTemplateProcessor.vb names.
 set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
