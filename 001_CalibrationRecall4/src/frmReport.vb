@@ -8,8 +8,8 @@ Public Class frmReport
 
 
     ''' <summary>
-    ''' Activated fires every time the window regains focus (and Mono raises it on no display without a
-    ''' window manager, so Shown renders too). The flag limits rendering to the first
+    ''' Activated fires every time the window regains focus; Mono raises none on a display without a
+    ''' window manager, so Shown renders too. The flag limits rendering to the first
     ''' activation, so switching back to the window does not re-run the report.
     ''' </summary>
     Private Sub frmReport_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
