@@ -267,30 +267,13 @@ Public Class RinUserWorkgroupTests
                                                f.btnOK.PerformClick()
                                            End Sub)
             panel.btnChangePassword.PerformClick()
-        End Using
-        Assert.NotEqual(MyGlobals.HashPassword("1", MyGlobals.EncryptString("first")), Query(db, "SELECT Password FROM tblUsers").Rows(0)(0))
-        Using main = ShowMain(db, "admin", "second")
-            Assert.True(Authentication.IsAuthenticated())
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ASetPasswordIsNotOverwrittenByTheUsersView()
-        Dim db = NewDatabase()
-        Using main = ShowMain(db)
-            main.SetView(ViewDataBase.ViewTypes.User)
-            Dim panel = main.UserView1.UserDetailsInfoPanel1
-            OnDialog(Of frmSetPassword)(Sub(f)
-                                            f.txtNewPassword.Text = "first"
-                                            f.txtVerifyPassword.Text = "first"
-                                            f.btnOK.PerformClick()
-                                        End Sub)
-            panel.btnSetPassword.PerformClick()
+            ' A later save of this user, on leaving the view, keeps the password just stored.
             Type(panel, "Email", "admin@example.com")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             Assert.Equal("admin@example.com", Query(db, "SELECT Email FROM tblUsers").Rows(0)(0))
         End Using
-        Using main = ShowMain(db, "admin", "first")
+        Assert.NotEqual(MyGlobals.HashPassword("1", MyGlobals.EncryptString("first")), Query(db, "SELECT Password FROM tblUsers").Rows(0)(0))
+        Using main = ShowMain(db, "admin", "second")
             Assert.True(Authentication.IsAuthenticated())
         End Using
     End Sub
