@@ -42,6 +42,8 @@ Public Class DBDateTimePicker
             Me.CustomFormat = ci.DateTimeFormat.ShortDatePattern
             MyBase.Value = Convert.ToDateTime(val).Date
         End If
+        ' Mono's picker does not redraw when only its format changes (to or from the empty one).
+        Invalidate()
 
         _flagging = False
 
@@ -84,6 +86,7 @@ Public Class DBDateTimePicker
             Me.Format = DateTimePickerFormat.Custom
         End If
 
+        Invalidate()
         For Each b As Binding In Me.DataBindings
             b.WriteValue()
         Next

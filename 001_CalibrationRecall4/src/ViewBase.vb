@@ -748,10 +748,16 @@ Public Partial Class ViewBase
 
 
                 GridView.DataSource = Nothing
+                ' Mono's currency manager fills the fields from the new list at the old position
+                ' before it moves the position into the list, which throws past its last row: the
+                ' fields are filled once the position is in the list.
+                ParentBindingSource.SuspendBinding()
                 ParentBindingSource.DataSource = dgv
                 If dgv.Tables.Count > 0 Then
                     ParentBindingSource.DataMember = dgv.Tables(0).TableName
                 End If
+                ParentBindingSource.ResumeBinding()
+                ParentBindingSource.ResetBindings(False)
                 GridView.DataSource = ParentBindingSource
 
                 ' Retrieve the information about all db fields in this view.

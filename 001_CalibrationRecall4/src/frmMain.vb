@@ -1459,6 +1459,9 @@ Partial Public Class frmMain
 
         For Each c As Control In CurrentView.Controls
             If TypeOf c Is Splitter Then
+                ' Mono's grid can't move to a row while it shows none (Details View left it only its
+                ' header): the grid keeps room for its header, a row and a scroll bar.
+                CType(c, Splitter).MinSize = CurrentView.GetGridView.ColumnHeadersHeight + 2 * CurrentView.GetGridView.RowTemplate.Height
 
                 Select Case ViewType
 

@@ -327,6 +327,66 @@ Public Class GageTests
     End Sub
 
     <Fact>
+    Public Sub AFilterListsItsGagesWhateverRowWasSelectedAndCurrentListOpens()
+        Using main = Start(GageDatabase())
+            Dim v = main.GageView1
+            v.navBtnDetails.PerformClick()
+            ShowGage(v, "T-3")
+            CType(v.ViewOptions, GageViewOptions).optGagesOverdue.PerformClick()
+            Assert.Equal("T-1", ToolIDs(v))
+            Assert.Equal("T-1", Field(v.GageDetailsInfoPanel1, "ToolID").Text)
+            Dim opened = False
+            OnDialog(Of frmReport)(Sub(f)
+                                       opened = True
+                                       f.Close()
+                                   End Sub)
+            v.btnPreviewList.PerformClick()
+            Assert.True(opened)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InDetailsViewTheNavigatorMovesAndSaveSaves()
+        Dim db = GageDatabase()
+        Using main = Start(db)
+            Dim p = main.GageView1.GageDetailsInfoPanel1
+            main.mnuDetailsView.PerformClick()
+            p.BindingNavigatorMoveNextItem1.PerformClick()
+            Assert.Equal("T-2", Field(p, "ToolID").Text)
+            Field(p, "Description").Text = "Outside micrometer"
+            p.SaveToolStripButton.PerformClick()
+            Assert.Equal("Outside micrometer", Scalar(db, "SELECT Description FROM tblGages WHERE ToolID = 'T-2'"))
+            p.BindingNavigatorMovePreviousItem1.PerformClick()
+            Assert.Equal("T-1", Field(p, "ToolID").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BrowsingTheStatusTabWritesNoDatesAndShowsEachGagesOwn()
+        Dim db = GageDatabase()
+        Using main = Start(db)
+            Dim v = main.GageView1
+            Dim st = v.GageIStatusDetailsInfoPanel1
+            ShowGage(v, "T-2")
+            v.navBtnIStatus.PerformClick()
+            st.radioScheduleDate.PerformClick()
+            st.dateScheduleDate.SetValue(New Date(2026, 12, 1))
+            st.txtScheduleDays.TextBox1.Text = "24"
+            st.btnApply.PerformClick()
+            For Each toolID In {"T-1", "T-2", "T-1"}
+                ShowGage(v, toolID)
+            Next
+            Assert.IsType(Of DBNull)(st.dateSpecificDate.Value)
+            ShowGage(v, "T-2")
+            Assert.Equal(New Date(2026, 12, 1), st.dateScheduleDate.Value)
+            ShowGage(v, "T-1")
+            Assert.Equal(New Date(2026, 12, 1), Scalar(db, "SELECT ScheduleDate FROM tblGages WHERE ToolID = 'T-2'"))
+            Assert.Equal(New Date(2026, 12, 25), Scalar(db, "SELECT CalibrationDue FROM tblGages WHERE ToolID = 'T-2'"))
+            Assert.Equal(0, CInt(Scalar(db, "SELECT COUNT(*) FROM tblGages WHERE SpecificDate IS NOT NULL OR ToolID <> 'T-2' AND ScheduleDate IS NOT NULL")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DuplicateToolIdIsRefused()
         Dim db = GageDatabase()
         Using main = Start(db)
