@@ -34,7 +34,7 @@ Public Class Attachments
         ' does not exist. The fallback folder is not created here.
         If String.IsNullOrEmpty(settingsAttachmentsFolder) OrElse Not Directory.Exists(settingsAttachmentsFolder) Then
             settingsAttachmentsFolder = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-            settingsAttachmentsFolder = Path.Combine(settingsAttachmentsFolder, "CalibrationRecall\Attachments")
+            settingsAttachmentsFolder = Path.Combine(settingsAttachmentsFolder, "CalibrationRecall", "Attachments")
         End If
         Return settingsAttachmentsFolder
     End Function

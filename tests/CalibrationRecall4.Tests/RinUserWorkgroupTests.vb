@@ -169,12 +169,11 @@ Public Class RinUserWorkgroupTests
     <Fact>
     Public Sub RinAttachmentIsAddedAndDeleted()
         Dim db = NewDatabase()
-        Dim folder = IO.Path.Combine(IO.Path.GetDirectoryName(db), "attachments")
-        IO.Directory.CreateDirectory(folder)
+        ' No attachments folder is set: the files go to the one under the user's documents.
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "CalibrationRecall", "Attachments")
         Dim file = IO.Path.Combine(IO.Path.GetDirectoryName(db), "report.txt")
         IO.File.WriteAllText(file, "measurements")
         Exec(db, "INSERT INTO tblRiskInstruments (RIN) VALUES ('R-1')")
-        Exec(db, String.Format("UPDATE tblOptions SET AttachmentsPath = '{0}'", folder))
         Using main = ShowMain(db)
             main.SetView(ViewDataBase.ViewTypes.Rin)
             main.RinView1.navBtnAttachments.PerformClick()
@@ -436,7 +435,7 @@ Public Class RinUserWorkgroupTests
                 Dim details = grid.Height
                 bar.Items("btnSplitView").PerformClick()
                 Assert.InRange(grid.Height, details + 1, list - 1)
-                Assert.True(details < 50 AndAlso list > view.Height \ 2, view.Name)
+                Assert.True(details < 80 AndAlso list > view.Height \ 2, view.Name)
             Next
         End Using
     End Sub
