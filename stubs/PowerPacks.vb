@@ -1,4 +1,4 @@
-' Stand-in for Microsoft.VisualBasic.PowerPacks: a container control that draws its line shapes.
+' Stand-in for Microsoft.VisualBasic.PowerPacks: a container control whose line shapes are drawn on its parent.
 Namespace Microsoft.VisualBasic.PowerPacks
 
     Public MustInherit Class Shape
@@ -23,15 +23,12 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Public ReadOnly Property Shapes As New ShapeCollection
 
-        Public Sub New()
-            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            BackColor = Color.Transparent
-        End Sub
-
-        ' The container lies behind the form's other controls: they show and take their clicks.
-        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            SendToBack()
+        ' The lines are drawn on the parent, and the container shows no window of its own: under Mono
+        ' such a window lies over the parent's other controls, whatever their order.
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            MyBase.OnParentChanged(e)
+            Visible = False
+            If Parent IsNot Nothing Then AddHandler Parent.Paint, AddressOf PaintLines
         End Sub
 
         ' The lines scale with the container when the form scales to its font.
@@ -45,8 +42,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
             Next
         End Sub
 
-        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-            MyBase.OnPaint(e)
+        Private Sub PaintLines(ByVal sender As Object, ByVal e As PaintEventArgs)
             For Each line In Shapes.OfType(Of LineShape)()
                 Using pen As New Pen(line.BorderColor)
                     e.Graphics.DrawLine(pen, line.X1, line.Y1, line.X2, line.Y2)

@@ -22,4 +22,24 @@ Public Class WinFormHelpers
         Return argument.Replace("%", "%25").Replace("&", "%26").Replace(":", "%3A").Replace(vbTab, "%0D").Replace(vbCrLf, "%0A").Replace("?", "%3F").Replace("""", "%22").Replace(" ", "%20")
     End Function
 
+    ''' <summary>
+    ''' Under Mono a form whose designer sets its ClientSize, then ControlBox = False and then its
+    ''' caption text is sized without a caption bar, and shows that much less of its ClientSize (the
+    ''' bottom of its buttons). Run when the program is idle, this gives each such form shown the
+    ''' ClientSize it was given.
+    ''' </summary>
+    Public Shared Sub ShowGivenClientSizes(ByVal sender As Object, ByVal e As EventArgs)
+        Dim given = GetType(Form).GetField("clientsize_set", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If given Is Nothing Then Exit Sub
+        For Each f As Form In Application.OpenForms
+            Dim size = CType(given.GetValue(f), Size)
+            If Not f.ControlBox AndAlso f.Visible AndAlso size.Width = f.ClientSize.Width AndAlso size.Height - f.ClientSize.Height = f.Height - f.ClientSize.Height - (f.Width - f.ClientSize.Width) Then
+                ' The controls stay where they were laid out, and are anchored to the new size.
+                f.SuspendLayout()
+                f.ClientSize = size
+                f.ResumeLayout(False)
+            End If
+        Next
+    End Sub
+
 End Class

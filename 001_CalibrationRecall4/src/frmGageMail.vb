@@ -14,6 +14,10 @@ Public Class frmGageMail
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
+        ' Mono draws right-aligned label text past the label's right edge, which cuts its last letter
+        ' ("Tc", "Subjec"): these two labels read from the left.
+        Label1.TextAlign = ContentAlignment.TopLeft
+        Label2.TextAlign = ContentAlignment.TopLeft
 
     End Sub
 

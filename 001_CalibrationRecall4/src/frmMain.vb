@@ -1777,6 +1777,8 @@ Partial Public Class frmMain
         'This call is required by the Windows Form Designer.
         MyGlobals.ShowLanguage(SharedSettings.Value("lang"))
         InitializeComponent()
+        RemoveHandler Application.Idle, AddressOf WinFormHelpers.ShowGivenClientSizes
+        AddHandler Application.Idle, AddressOf WinFormHelpers.ShowGivenClientSizes
     End Sub
 
     Private Sub SendMailToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendMailToolStripMenuItem.Click

@@ -8,6 +8,10 @@ Public Class frmRINMail
         MyGlobals.ShowLanguage(SharedSettings.Value("lang"))
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' Mono draws right-aligned label text past the label's right edge, which cuts its last letter
+        ' ("Tc", "Subjec"): these two labels read from the left.
+        Label1.TextAlign = ContentAlignment.TopLeft
+        Label2.TextAlign = ContentAlignment.TopLeft
 
     End Sub
     Public dt As CalRecallSMTPConfig

@@ -61,6 +61,28 @@ Public Class DesktopTests
     End Sub
 
     <Fact>
+    Public Sub ADialogWithoutAControlBoxShowsItsWholeClientSize()
+        Using main = ShowMain(NewDatabase())
+            Dim client As Size
+            Dim buttonsBottom As Integer
+            ' Looked at once the dialog's loop has been idle.
+            OnDialog(Of frmActivate)(Sub(f)
+                                         Dim later As New Timer With {.Interval = 300}
+                                         AddHandler later.Tick, Sub()
+                                                                    later.Dispose()
+                                                                    client = f.ClientSize
+                                                                    buttonsBottom = f.btnCancel.Bottom
+                                                                    f.Close()
+                                                                End Sub
+                                         later.Start()
+                                     End Sub)
+            main.mnuActivate.PerformClick()
+            Assert.Equal(New Size(437, 188), client)
+            Assert.InRange(buttonsBottom, 1, client.Height)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MessageBoxButtonsTakeTheTextsOfTheirRoles()
         Dim texts As New List(Of String)
         Using timer As New Timer With {.Interval = 300}

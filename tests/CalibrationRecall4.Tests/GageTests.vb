@@ -362,31 +362,6 @@ Public Class GageTests
     End Sub
 
     <Fact>
-    Public Sub BrowsingTheStatusTabWritesNoDatesAndShowsEachGagesOwn()
-        Dim db = GageDatabase()
-        Using main = Start(db)
-            Dim v = main.GageView1
-            Dim st = v.GageIStatusDetailsInfoPanel1
-            ShowGage(v, "T-2")
-            v.navBtnIStatus.PerformClick()
-            st.radioScheduleDate.PerformClick()
-            st.dateScheduleDate.SetValue(New Date(2026, 12, 1))
-            st.txtScheduleDays.TextBox1.Text = "24"
-            st.btnApply.PerformClick()
-            For Each toolID In {"T-1", "T-2", "T-1"}
-                ShowGage(v, toolID)
-            Next
-            Assert.IsType(Of DBNull)(st.dateSpecificDate.Value)
-            ShowGage(v, "T-2")
-            Assert.Equal(New Date(2026, 12, 1), st.dateScheduleDate.Value)
-            ShowGage(v, "T-1")
-            Assert.Equal(New Date(2026, 12, 1), Scalar(db, "SELECT ScheduleDate FROM tblGages WHERE ToolID = 'T-2'"))
-            Assert.Equal(New Date(2026, 12, 25), Scalar(db, "SELECT CalibrationDue FROM tblGages WHERE ToolID = 'T-2'"))
-            Assert.Equal(0, CInt(Scalar(db, "SELECT COUNT(*) FROM tblGages WHERE SpecificDate IS NOT NULL OR ToolID <> 'T-2' AND ScheduleDate IS NOT NULL")))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub DuplicateToolIdIsRefused()
         Dim db = GageDatabase()
         Using main = Start(db)
@@ -451,6 +426,16 @@ Public Class GageTests
             Assert.Equal(New Date(2030, 1, 31), Scalar(db, "SELECT CalibrationDue FROM tblGages WHERE ToolID = 'T-1'"))
             Assert.Equal(1, CInt(Scalar(db, "SELECT CalibrationStatus FROM tblGages WHERE ToolID = 'T-1'")))
             Assert.Contains("1/31/2030", CStr(Scalar(db, "SELECT Event FROM tblHistory WHERE GageID = 1")))
+
+            ' Browsing the gages writes no dates, and each shows its own stored ones.
+            For Each toolID In {"T-2", "T-1", "T-3"}
+                ShowGage(v, toolID)
+            Next
+            Assert.IsType(Of DBNull)(st.dateSpecificDate.Value)
+            ShowGage(v, "T-1")
+            Assert.Equal(New Date(2030, 1, 1), st.dateScheduleDate.Value)
+            Assert.Equal(New Date(2030, 1, 1), Scalar(db, "SELECT ScheduleDate FROM tblGages WHERE ToolID = 'T-1'"))
+            Assert.Equal(0, CInt(Scalar(db, "SELECT COUNT(*) FROM tblGages WHERE SpecificDate IS NOT NULL")))
 
             ' A change of status is written to the history too; no calibration clears the date.
             st.radioInCalibrationLab.PerformClick()
