@@ -22,6 +22,9 @@ Public Class WinFormHelpers
         Return argument.Replace("%", "%25").Replace("&", "%26").Replace(":", "%3A").Replace(vbTab, "%0D").Replace(vbCrLf, "%0A").Replace("?", "%3F").Replace("""", "%22").Replace(" ", "%20")
     End Function
 
+    ' The ClientSize Mono records as given to a form (no such field under .NET).
+    Private Shared ReadOnly given As Reflection.FieldInfo = GetType(Form).GetField("clientsize_set", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
     ''' <summary>
     ''' Under Mono a form whose designer sets its ClientSize, then ControlBox = False and then its
     ''' caption text is sized without a caption bar, and shows that much less of its ClientSize (the
@@ -29,7 +32,6 @@ Public Class WinFormHelpers
     ''' ClientSize it was given.
     ''' </summary>
     Public Shared Sub ShowGivenClientSizes(ByVal sender As Object, ByVal e As EventArgs)
-        Dim given = GetType(Form).GetField("clientsize_set", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If given Is Nothing Then Exit Sub
         For Each f As Form In Application.OpenForms
             Dim size = CType(given.GetValue(f), Size)
