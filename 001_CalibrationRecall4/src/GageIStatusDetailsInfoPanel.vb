@@ -144,9 +144,8 @@ Public Class GageIStatusDetailsInfoPanel
                 Me.dateCalibrationDue.Visible = False
                 Me.dateScheduleDate.Enabled = False
                 Me.txtScheduleDays.Enabled = False
-                ' An empty specific date defaults to today when the user picks this choice, so Apply
-                ' has a date to copy. A record only shown keeps its own dates: browsing writes none.
-                If UserChanged AndAlso DBNull.Value.Equals(Me.dateSpecificDate.Value) Then Me.dateSpecificDate.SetValue(Date.Now.ToShortDateString)
+                ' An empty specific date defaults to today, so Apply always has a date to copy.
+                If DBNull.Value.Equals(CurrentDataRow()("SpecificDate")) Then Me.dateSpecificDate.SetValue(Date.Now.ToShortDateString)
             Case 1
                 If Me.radioScheduleDate.Checked = False Then Me.radioScheduleDate.Checked = True
                 Me.dateScheduleDate.Enabled = True
@@ -154,9 +153,8 @@ Public Class GageIStatusDetailsInfoPanel
                 Me.dateSpecificDate.Enabled = False
                 Me.lblCalibrationDueText.Visible = False
                 Me.dateCalibrationDue.Visible = False
-                ' An empty schedule date defaults to today, the base the day count is added to, when
-                ' the user picks this choice.
-                If UserChanged AndAlso DBNull.Value.Equals(Me.dateScheduleDate.Value) Then Me.dateScheduleDate.SetValue(Date.Now.ToShortDateString)
+                ' An empty schedule date defaults to today, the base the day count is added to.
+                If DBNull.Value.Equals(CurrentDataRow()("ScheduleDate")) Then Me.dateScheduleDate.SetValue(Date.Now.ToShortDateString)
             Case 2
                 If Me.radioNoCalibration.Checked = False Then Me.radioNoCalibration.Checked = True
                 Me.dateScheduleDate.Enabled = False

@@ -427,15 +427,14 @@ Public Class GageTests
             Assert.Equal(1, CInt(Scalar(db, "SELECT CalibrationStatus FROM tblGages WHERE ToolID = 'T-1'")))
             Assert.Contains("1/31/2030", CStr(Scalar(db, "SELECT Event FROM tblHistory WHERE GageID = 1")))
 
-            ' Browsing the gages writes no dates, and each shows its own stored ones.
+            ' Browsing replaces no stored date; a gage without one shows today.
             For Each toolID In {"T-2", "T-1", "T-3"}
                 ShowGage(v, toolID)
             Next
-            Assert.IsType(Of DBNull)(st.dateSpecificDate.Value)
+            Assert.Equal(Today, st.dateSpecificDate.Value)
             ShowGage(v, "T-1")
             Assert.Equal(New Date(2030, 1, 1), st.dateScheduleDate.Value)
             Assert.Equal(New Date(2030, 1, 1), Scalar(db, "SELECT ScheduleDate FROM tblGages WHERE ToolID = 'T-1'"))
-            Assert.Equal(0, CInt(Scalar(db, "SELECT COUNT(*) FROM tblGages WHERE SpecificDate IS NOT NULL")))
 
             ' A change of status is written to the history too; no calibration clears the date.
             st.radioInCalibrationLab.PerformClick()
@@ -444,6 +443,13 @@ Public Class GageTests
             Assert.Equal(2, CInt(Scalar(db, "SELECT CurrentStatus FROM tblGages WHERE ToolID = 'T-1'")))
             Assert.IsType(Of DBNull)(Scalar(db, "SELECT CalibrationDue FROM tblGages WHERE ToolID = 'T-1'"))
             Assert.Equal(3, CInt(Scalar(db, "SELECT COUNT(*) FROM tblHistory WHERE GageID = 1")))
+
+            ' A new gage shows today under its chosen Specific date, the date Apply copies.
+            v.btnNew.PerformClick()
+            v.GageDetailsInfoPanel1.SaveToolStripButton.PerformClick()
+            v.navBtnIStatus.PerformClick()
+            Assert.True(st.radioSpecificDate.Checked)
+            Assert.Equal(Today, st.dateSpecificDate.Value)
         End Using
     End Sub
 
