@@ -114,11 +114,11 @@ Public Class Custodian
                         ' current name may already be the new one. The new name and email come
                         ' from the Current version.
                         If Not IsDBNull(row("CustodianID", DataRowVersion.Original)) Then
-                            UpdateCustodian(CInt(row("CustodianID", DataRowVersion.Original)), row("Custodian", DataRowVersion.Current).ToString(), CStr(row("EmailID", DataRowVersion.Current)))
+                            UpdateCustodian(CInt(row("CustodianID", DataRowVersion.Original)), row("Custodian", DataRowVersion.Current).ToString(), row("EmailID", DataRowVersion.Current).ToString())
                         Else
                             Dim CustodianRow = GetCustodianID(CStr(row("Custodian", DataRowVersion.Original)))
                             If CustodianRow IsNot Nothing Then
-                                UpdateCustodian(CInt(CustodianRow("CustodianID")), row("Custodian", DataRowVersion.Current).ToString(), CStr(row("EmailID", DataRowVersion.Current)))
+                                UpdateCustodian(CInt(CustodianRow("CustodianID")), row("Custodian", DataRowVersion.Current).ToString(), row("EmailID", DataRowVersion.Current).ToString())
                             End If
                         End If
 
