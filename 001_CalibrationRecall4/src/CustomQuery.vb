@@ -154,19 +154,24 @@ Public Class CustomQuery
                     Return String.Empty
                 End If
                 value = number.ToString(Globalization.CultureInfo.InvariantCulture)
+            Case OperatorTypes.DateEquals, OperatorTypes.DateGreater, OperatorTypes.DateLess
+                Dim dteCheck As Date
+                If Not Date.TryParse(value, dteCheck) Then
+                    Return String.Empty
+                End If
         End Select
         Select Case operatorType
             Case OperatorTypes.DateEquals
                 Dim dte As Date = CType(value, Date)
-                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToShortDateString
+                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
                 returnPhrase = String.Format("{0} = #{1}# ", fieldName, value)
             Case OperatorTypes.DateGreater
                 Dim dte As Date = CType(value, Date)
-                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToShortDateString
+                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
                 returnPhrase = String.Format("{0} >= #{1}# ", fieldName, value)
             Case OperatorTypes.DateLess
                 Dim dte As Date = CType(value, Date)
-                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToShortDateString
+                value = dte.AddHours(-1 * dte.Hour).AddMinutes(-1 * dte.Minute).AddSeconds(-1 * dte.Second).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture)
                 returnPhrase = String.Format("{0} <= #{1}# ", fieldName, value)
             Case OperatorTypes.NumEquals
                 returnPhrase = String.Format("{0} = {1} ", fieldName, value)
@@ -256,11 +261,12 @@ Public Class CustomQuery
     '*****Functions for checking duplicate query name in ADD or rename********
     Public Function IfExitsQueryName(ByVal strQueryName As String, ByVal intViewID As Integer) As DataTable
         Dim strSQL As String = String.Format("SELECT * from tblQuery WHERE QueryName='{0}' and ViewID = {1}", Helpers.HandleApostropheValues(strQueryName), intViewID)
+        Dim tblQueryName As DataTable = Nothing
         Dim ds As DataSet = _datahelper.ExecuteDataset(strSQL)
         If Not (IsNothing(ds)) AndAlso ds.Tables.Count > 0 Then
-            _tblQueryItems = ds.Tables(0)
+            tblQueryName = ds.Tables(0)
         End If
-        Return _tblQueryItems
+        Return tblQueryName
     End Function
     Public Function GetsQueryNameByQID(ByVal IQID As Integer, ByVal intViewID As Integer) As DataTable
         Dim tbl_QueryNamebyQID As New DataTable

@@ -50,8 +50,6 @@ Public Class frmQueryDetails
         _operators = CustomQuery.GetQueryOperators()
         txtQueryName.Text = _customQuery.QueryName
 
-        ' The items are read before IfExitsQueryName is ever called, since that call replaces the
-        ' query's cached item table.
         Dim dt As DataTable = _customQuery.GetQueryItems()
         If Not IsNothing(dt) Then
             For Each row As DataRow In dt.Rows
