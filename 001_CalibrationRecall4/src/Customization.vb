@@ -216,7 +216,7 @@ Public Class Customization
         End If
         ' "1" is appended until the name is free in every view and not reserved. For example,
         ' "DueDate" becomes "DueDate1", then "DueDate11", and "date" becomes "date1".
-        Do While (ColumnNameExists(columnName) Or ColumnNameIsInvalid(columnName))
+        Do While (ColumnNameExists(columnName) Or ColumnNameIsInvalid(columnName) Or ColumnNameExistsForDBUpgrade(ViewDataBase.GetTableName(viewID), columnName))
             columnName = String.Format("{0}1", columnName)
         Loop
         Return columnName
@@ -229,9 +229,9 @@ Public Class Customization
         data = _dataHelper.ExecuteDataset(sql)
         Dim i As Integer
         For i = 0 To data.Tables(0).Rows.Count - 1
-            ' String.Compare here is case-sensitive, while the reserved-word check ignores case.
+            ' String.Compare here ignores case, as the reserved-word check does.
             ' Returns False when no row matches.
-            If String.Compare(CStr(data.Tables(0).Rows(i)("ColumnName")), columnName) = 0 Then
+            If String.Compare(CStr(data.Tables(0).Rows(i)("ColumnName")), columnName, True) = 0 Then
                 Return True
             End If
         Next
@@ -460,10 +460,13 @@ Public Class Customization
         For Each dr As DataRow In _ds.Tables(0).Rows
             Dim xml As XElement = Settings.GetXMLSettings(CInt(dr("UserID")), My.Settings.DatabasePath)
             If Not IsNothing(xml) Then
-                ' Each user's settings must hold exactly one column of this name under the
-                ' matching views. SingleOrDefault throws when there are two, and Remove is called
-                ' on Nothing when there are none.
-                xml.Descendants("view").Where(Function(t) t.Attribute("type").Value = searchText).Descendants(elemntName).Where(Function(c) c.Attribute("name").Value = colName).SingleOrDefault().Remove()
+                ' Each user's settings must hold at most one column of this name under the
+                ' matching views. SingleOrDefault throws when there are two, and nothing is
+                ' removed when there are none.
+                Dim oldColumn As XElement = xml.Descendants("view").Where(Function(t) t.Attribute("type").Value = searchText).Descendants(elemntName).Where(Function(c) c.Attribute("name").Value = colName).SingleOrDefault()
+                If oldColumn IsNot Nothing Then
+                    oldColumn.Remove()
+                End If
                 ' The remaining columns are sorted by their old colposition and renumbered from 0
                 ' with no gaps. For example, positions 0, 1, 3 and 4 left after removing 2 become
                 ' 0, 1, 2 and 3.
