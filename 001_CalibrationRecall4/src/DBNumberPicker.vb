@@ -13,21 +13,22 @@ Public Class DBNumberPicker
         ' validation. The subroutine sets the underlying value. 
         If _flagging Then Return
         _flagging = True
-
-        If Convert.IsDBNull(val) OrElse IsNothing(val) Then
-            ' Handle null value. 
-            ' Set a flag, set the underlying value to null. 
-            _isNull = True
-            MyBase.Value = 0
-        ElseIf IsNumeric(val) Then
-            ' Handle valid value. 
-            ' Put the control in non-null state, 
-            ' set the underlying value to the control value. 
-            _isNull = False
-            MyBase.Value = CDec(val)
-        End If
-
-        _flagging = False
+        Try
+            If Convert.IsDBNull(val) OrElse IsNothing(val) Then
+                ' Handle null value. 
+                ' Set a flag, set the underlying value to null. 
+                _isNull = True
+                MyBase.Value = 0
+            ElseIf IsNumeric(val) Then
+                ' Handle valid value. 
+                ' Put the control in non-null state, 
+                ' set the underlying value to the control value. 
+                _isNull = False
+                MyBase.Value = CDec(val)
+            End If
+        Finally
+            _flagging = False
+        End Try
 
     End Sub
 
