@@ -8,10 +8,10 @@ Imports System.Text
 Public Class DataHelper
 
     Public Sub New(ByVal connectionString As String)
-        ' A bare file path becomes a Jet 4.0 connection string. Only an upper-case "PROVIDER"
-        ' counts as already present. For example, "data.mdb" becomes
+        ' A bare file path becomes a Jet 4.0 connection string. An upper-case "PROVIDER", or
+        ' "provider=" in any case, counts as already present. For example, "data.mdb" becomes
         ' "PROVIDER=Microsoft.Jet.OLEDB.4.0;DATA SOURCE=data.mdb".
-        If Not connectionString.Contains("PROVIDER") Then _
+        If Not (connectionString.Contains("PROVIDER") OrElse connectionString.IndexOf("PROVIDER=", StringComparison.OrdinalIgnoreCase) >= 0) Then _
             connectionString = "PROVIDER=Microsoft.Jet.OLEDB.4.0;DATA SOURCE=" & connectionString
 
         _connectionString = connectionString
