@@ -585,7 +585,7 @@ Public Class DetailsInfoPanelBase
             End If
         Next
 
-        If i < 1000 Then ' the loop succeeds else fails
+        If i < 999 Then ' the loop succeeds else fails
             Return CStr(Number & IIf(i > 0, i, String.Empty))
         End If
 
@@ -745,7 +745,9 @@ Public Class DetailsInfoPanelBase
         Dim layoutPanel As TableLayoutPanel = Me.GetLayoutPanel
 
         If Not IsNothing(layoutPanel) Then
+            Dim oldControls As List(Of Control) = New List(Of Control)
             For Each ctrl As Control In layoutPanel.Controls
+                oldControls.Add(ctrl)
                 ' Bindings are cleared before the controls are removed so the old controls stop
                 ' tracking the binding source.
                 ctrl.DataBindings.Clear()
@@ -754,6 +756,9 @@ Public Class DetailsInfoPanelBase
                 End If
             Next
             layoutPanel.Controls.Clear()
+            For Each oldCtrl As Control In oldControls
+                oldCtrl.Dispose()
+            Next
 
             Try
                 If Not IsNothing(Me.ParentBindingSource) Then
