@@ -237,7 +237,7 @@ Public Class Gage
         Dim sql As String
         ' EventDate is selected twice: once as the stored date, and once as Access FORMAT text in
         ' month/day/year form.
-        sql = String.Format("SELECT HistoryID, EventDate, Event,FORMAT(EventDate, 'MM/DD/YYYY') AS EventDate FROM tblHistory WHERE GageID = {0}", GageID)
+        sql = String.Format("SELECT HistoryID, EventDate, Event,FORMAT(tblHistory.EventDate, 'MM/DD/YYYY') AS EventDate FROM tblHistory WHERE GageID = {0}", GageID)
         Return DataHelper.ExecuteDatatable(sql)
     End Function
     Public Function GetAllHistoryForSelectedGage(ByVal GageID As Integer) As System.Data.DataSet
@@ -365,7 +365,7 @@ Public Class Gage
     Function GetAllToolSelectGages(ByVal whr As String) As DataTable
         ' whr is appended directly after the table name, so it must carry its own leading space
         ' and WHERE keyword.
-        Dim sql As String = String.Format("SELECT *,FORMAT(CalibrationDue, 'MM/DD/YYYY') AS CalibrationDue FROM tblGages" & whr)
+        Dim sql As String = String.Format("SELECT *,FORMAT(tblGages.CalibrationDue, 'MM/DD/YYYY') AS CalibrationDue FROM tblGages" & whr)
         Return DataHelper.ExecuteDatatable(sql)
     End Function
     Function GetCurrentGage(ByVal ToolID As String) As DataRow
@@ -382,7 +382,7 @@ Public Class Gage
         ' The # delimiters form an Access date literal, and .Date drops the time part. Gages due
         ' on firstDt itself are included. The LEFT JOIN keeps gages that have no matching
         ' custodian, with an empty EmailID.
-        Dim sql As String = String.Format("SELECT tblGages.*, tblCustodians.EmailID FROM tblGages left outer join tblCustodians on tblGages.Custodian = tblCustodians.Custodian WHERE CalibrationDue <=#{0}#", firstDt.Date)
+        Dim sql As String = String.Format(System.Globalization.CultureInfo.InvariantCulture, "SELECT tblGages.*, tblCustodians.EmailID FROM tblGages left outer join tblCustodians on tblGages.Custodian = tblCustodians.Custodian WHERE CalibrationDue <=#{0:MM/dd/yyyy}#", firstDt.Date)
         Return DataHelper.ExecuteDatatable(sql)
     End Function
 
