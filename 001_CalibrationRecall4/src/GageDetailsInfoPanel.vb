@@ -38,7 +38,7 @@ Public Class GageDetailsInfoPanel
         Using frmMail As frmGageMail = New frmGageMail
             frmMail.SpellChecker = CType(ParentForm, frmMain).RadSpellChecker1
 
-            Dim oDataRow As System.Data.DataRow = CType(DirectCast(ParentBindingSource.Current, DataRowView).Row, DataRow)
+            Dim oDataRow As System.Data.DataRow = If(ParentBindingSource.Current Is Nothing, Nothing, CType(DirectCast(ParentBindingSource.Current, DataRowView).Row, DataRow))
 
             If Not IsNothing(oDataRow) Then
 
