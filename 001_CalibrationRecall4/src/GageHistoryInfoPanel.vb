@@ -79,17 +79,20 @@ Public Class GageHistoryInfoPanel
                     MessageBoxManager.Yes = LanguageSupport.GetText("t000207")
                     MessageBoxManager.No = LanguageSupport.GetText("t000208")
                     MessageBoxManager.Register()
-                    confirmResult = MessageBox.Show(messageText, LanguageSupport.GetText("t000003"), MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk)
+                    Try
+                        confirmResult = MessageBox.Show(messageText, LanguageSupport.GetText("t000003"), MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk)
 
-                    If confirmResult = Windows.Forms.DialogResult.Yes Then
-                        iReturn = MyGlobals.Gage.DeleteGageHistory(HistoryID)
-                        ' The row is removed from the view only when the database delete reports
-                        ' success.
-                        If iReturn Then
-                            currentItem.Delete()
+                        If confirmResult = Windows.Forms.DialogResult.Yes Then
+                            iReturn = MyGlobals.Gage.DeleteGageHistory(HistoryID)
+                            ' The row is removed from the view only when the database delete reports
+                            ' success.
+                            If iReturn Then
+                                currentItem.Delete()
+                            End If
                         End If
-                    End If
-                    MessageBoxManager.Unregister()
+                    Finally
+                        MessageBoxManager.Unregister()
+                    End Try
                 Else
                     iReturn = MyGlobals.Gage.DeleteGageHistory(HistoryID)
                     If iReturn Then
