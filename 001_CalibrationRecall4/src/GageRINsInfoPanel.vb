@@ -81,13 +81,16 @@ Inherits ListInfoPanelBase
                 MessageBoxManager.No = LanguageSupport.GetText("t000208")
                 ' The Yes/No captions set above apply only between Register and Unregister.
                 MessageBoxManager.Register()
-                If MessageBox.Show(String.Format(LanguageSupport.GetText("t000468"), rin, toolId), LanguageSupport.GetText("t000003"), MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk) = Windows.Forms.DialogResult.Yes Then
-                    If Gage.DeleteGageRIN(rin, toolId) Then
-                        ' The bound row is removed only when the database delete reports success.
-                        row.Delete()
+                Try
+                    If MessageBox.Show(String.Format(LanguageSupport.GetText("t000468"), rin, toolId), LanguageSupport.GetText("t000003"), MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk) = Windows.Forms.DialogResult.Yes Then
+                        If Gage.DeleteGageRIN(rin, toolId) Then
+                            ' The bound row is removed only when the database delete reports success.
+                            row.Delete()
+                        End If
                     End If
-                End If
-                MessageBoxManager.Unregister()
+                Finally
+                    MessageBoxManager.Unregister()
+                End Try
             Else
                 If Gage.DeleteGageRIN(rin, toolId) Then
                     row.Delete()
