@@ -76,6 +76,8 @@ Public Class GageView
         _report.Text = rs.GetString("Report_Title10_" & SharedSettings.Value("lang").ToString.Trim)
         _report.Viewer1.Document = _rptDetails.Document
         _report.ShowDialog()
+        _report.Dispose()
+        _rptDetails.Dispose()
 
     End Sub
 
