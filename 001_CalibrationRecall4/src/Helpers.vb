@@ -31,7 +31,7 @@ Public Class Helpers
                 work = IncrementString(g1, maxlength) & "."
             ElseIf IsNumeric(vchr) Then
                 If vchr = "9" Then
-                    work = IncrementString(g1, maxlength) & 0
+                    work = If(g1 = "", "1", IncrementString(g1, maxlength)) & 0
                 Else
                     work = g1 & Val(vchr) + 1
                 End If
@@ -63,7 +63,7 @@ Public Class Helpers
         End If
 
         If (work.Length > maxlength) Then
-            work = work.Substring(0, maxlength - 1)
+            work = work.Substring(0, maxlength)
         End If
 
         Return work
