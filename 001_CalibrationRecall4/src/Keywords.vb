@@ -66,14 +66,15 @@ Public Class Keywords
                 Select Case r.RowState
                     Case DataRowState.Added
                         Me.InsertKeyword(CType(r("FieldID"), Integer), r("OptionValue").ToString)
+                        i += 1
                     Case DataRowState.Deleted
                         ' A deleted row exposes only its Original version; reading the Current
                         ' version would throw.
-                        Me.DeleteKeyword(CType(r("FieldID", DataRowVersion.Original), Integer), r("OptionValue", DataRowVersion.Original).ToString)
+                        i += Me.DeleteKeyword(CType(r("FieldID", DataRowVersion.Original), Integer), r("OptionValue", DataRowVersion.Original).ToString)
                     Case DataRowState.Modified
                         ' The old OptionValue identifies the stored row, because there is no
                         ' separate key.
-                        Me.UpdateKeyword(CType(r("FieldID", DataRowVersion.Original), Integer), _
+                        i += Me.UpdateKeyword(CType(r("FieldID", DataRowVersion.Original), Integer), _
                                          r("OptionValue", DataRowVersion.Current).ToString, _
                                          r("OptionValue", DataRowVersion.Original).ToString)
                 End Select
