@@ -185,7 +185,7 @@ HandleGroupBoxes:
                 Dim DLang As CultureInfo = New CultureInfo(IO.Path.GetFileNameWithoutExtension(D))
                 Dim DC As WordDictionary = New WordDictionary()
                 ' The stream is closed once Load returns.
-                Using s As New FileStream(D, FileMode.Open)
+                Using s As New FileStream(D, FileMode.Open, FileAccess.Read, FileShare.Read)
                     DC.Load(s)
                 End Using
                 DSC.AddDictionary(DC, DLang)
