@@ -272,13 +272,15 @@ Public Class NavBar    ' it hold view options which are user options panels
             Dim img As Image = titleBarGripBmp
 
             ' Render the background gradient
-            g.DrawLine(New Pen(titlebarColor1), rect.X, rect.Y, rect.X + rect.Width, rect.Y)
-            g.DrawLine(New Pen(titlebarColor2), rect.X, rect.Y + 1, rect.X + rect.Width, rect.Y + 1)
-            g.DrawLine(New Pen(titlebarColor3), rect.X, rect.Y + 2, rect.X + rect.Width, rect.Y + 2)
-            g.DrawLine(New Pen(titlebarColor4), rect.X, rect.Y + 3, rect.X + rect.Width, rect.Y + 3)
-            g.DrawLine(New Pen(titlebarColor5), rect.X, rect.Y + 4, rect.X + rect.Width, rect.Y + 4)
-            g.DrawLine(New Pen(titlebarColor6), rect.X, rect.Y + 5, rect.X + rect.Width, rect.Y + 5)
-            g.DrawLine(New Pen(titlebarColor7), rect.X, rect.Y + 6, rect.X + rect.Width, rect.Y + 6)
+            Using p1 As New Pen(titlebarColor1), p2 As New Pen(titlebarColor2), p3 As New Pen(titlebarColor3), p4 As New Pen(titlebarColor4), p5 As New Pen(titlebarColor5), p6 As New Pen(titlebarColor6), p7 As New Pen(titlebarColor7)
+                g.DrawLine(p1, rect.X, rect.Y, rect.X + rect.Width, rect.Y)
+                g.DrawLine(p2, rect.X, rect.Y + 1, rect.X + rect.Width, rect.Y + 1)
+                g.DrawLine(p3, rect.X, rect.Y + 2, rect.X + rect.Width, rect.Y + 2)
+                g.DrawLine(p4, rect.X, rect.Y + 3, rect.X + rect.Width, rect.Y + 3)
+                g.DrawLine(p5, rect.X, rect.Y + 4, rect.X + rect.Width, rect.Y + 4)
+                g.DrawLine(p6, rect.X, rect.Y + 5, rect.X + rect.Width, rect.Y + 5)
+                g.DrawLine(p7, rect.X, rect.Y + 6, rect.X + rect.Width, rect.Y + 6)
+            End Using
 
             ' This centres the grip horizontally. An image 40 wide in a bar 200 wide starts at x
             ' 80, and one pixel down from the top row.
