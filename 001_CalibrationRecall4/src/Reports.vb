@@ -527,7 +527,7 @@ Public Class Reports
       If IsNothing(frmMain.CurrentView().GetGridView.SortedColumn) Then
         dv.Sort = frmMain.CurrentView().GetGridView().Columns(0).DataPropertyName
       Else
-        dv.Sort = frmMain.CurrentView().GetGridView.SortedColumn.Name & IIf(frmMain.CurrentView().GetGridView.SortOrder = System.Windows.Forms.SortOrder.Descending, " DESC", " ASC")
+        dv.Sort = frmMain.CurrentView().GetGridView.SortedColumn.DataPropertyName & IIf(frmMain.CurrentView().GetGridView.SortOrder = System.Windows.Forms.SortOrder.Descending, " DESC", " ASC")
       End If
 
       'Using the initial ds (DataView) as the data source
