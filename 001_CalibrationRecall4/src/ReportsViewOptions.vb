@@ -63,6 +63,8 @@ Public Class ReportsViewOptions
                     If rem1 IsNot Nothing Then
                         rem1.Hide()
                         layoutPanel.Controls.Remove(rem1)
+                        ' The view's own grid is put back when the Reports view is shown again.
+                        If rem1 IsNot frmMain.ReportsView1.gridViewReports Then rem1.Dispose()
                     End If
 
 
