@@ -25,7 +25,7 @@ Public Class RinDetailsInfoPanel
 
     End Sub
     Private Sub btnAssociatedGage_Click(sender As System.Object, e As System.EventArgs) Handles btnAssociatedGage.Click
-        Dim currentRecord As DataRow = DirectCast(ParentBindingSource.Current, DataRowView).Row
+        Dim currentRecord As DataRow = If(IsNothing(ParentBindingSource.Current), Nothing, DirectCast(ParentBindingSource.Current, DataRowView).Row)
         If Not IsNothing(currentRecord) Then
             ' Both RINToolID and RinID must be set to find the gage; otherwise only a notice is
             ' shown.
@@ -47,7 +47,7 @@ Public Class RinDetailsInfoPanel
 
     Private Sub btnSendMail_Click(sender As System.Object, e As System.EventArgs) Handles btnSendMail.Click
         Using frmMail As New frmRINMail()
-            Dim currentRecord As DataRow = DirectCast(ParentBindingSource.Current, DataRowView).Row
+            Dim currentRecord As DataRow = If(IsNothing(ParentBindingSource.Current), Nothing, DirectCast(ParentBindingSource.Current, DataRowView).Row)
             If Not IsNothing(currentRecord) Then
                 ' With no matching user row the To box stays empty, but subject and body are still
                 ' filled from the template.
@@ -67,7 +67,7 @@ Public Class RinDetailsInfoPanel
             Else
                 MessageBoxManager.OK = LanguageSupport.GetText("t000108") 'ensure ok text set for language
                 MessageBoxManager.Register()
-                MessageBox.Show(String.Format(LanguageSupport.GetText("t000398"), currentRecord.Item("Assignee").ToString(), Chr(13) & Chr(10)), LanguageSupport.GetText("t000003"),
+                MessageBox.Show(String.Format(LanguageSupport.GetText("t000398"), String.Empty, Chr(13) & Chr(10)), LanguageSupport.GetText("t000003"),
                            MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                 MessageBoxManager.Unregister()
             End If
