@@ -70,6 +70,8 @@ Public Class RinView
           "Report_Title8_", SharedSettings.Value("lang").ToString.Trim))
         f.Viewer1.Document = r.Document
         f.ShowDialog()
+        f.Dispose()
+        r.Dispose()
 
     End Sub
 
