@@ -202,14 +202,14 @@ Public Class WGAccessDetailsInfoPanel
 
     ''' <summary>
     ''' Replaces the single character at pos and keeps the length at 255. For pos 3, characters 0 to
-    ''' 2 are kept, then access, then characters 4 to 254. The stored string must hold at least 255
-    ''' characters, and anything past position 254 is dropped.
+    ''' 2 are kept, then access, then characters 4 to 254. A shorter stored string is first padded
+    ''' with "0" to 255 characters, and anything past position 254 is dropped.
     ''' </summary>
     Private Sub UpdateAccess(pos As Integer, access As String)
 
         _dr = DirectCast(Me.ParentBindingSource.Current, DataRowView).Row
 
-        Dim s As String = _dr("Access").ToString
+        Dim s As String = _dr("Access").ToString.PadRight(255, "0"c)
         Dim sFirst As String = String.Empty
         Dim sNew As String = String.Empty
         Dim sEnd As String = String.Empty
