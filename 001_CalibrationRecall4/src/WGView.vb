@@ -99,6 +99,8 @@ Public Class WGView
 
         ' This blocks until the preview window is closed.
         frm.ShowDialog()
+        frm.Dispose()
+        rpt.Dispose()
 
     End Sub
 
