@@ -19,7 +19,7 @@ Public Class WinFormHelpers
     End Function
 
     Public Shared Function FormatMailToArgument(argument As String) As String
-        Return argument.Replace("%", "%25").Replace("&", "%26").Replace(":", "%3A").Replace(vbTab, "%0D").Replace(vbCrLf, "%0A").Replace("?", "%3F").Replace("""", "%22").Replace(" ", "%20")
+        Return argument.Replace("%", "%25").Replace("&", "%26").Replace(":", "%3A").Replace(vbTab, "%09").Replace(vbCrLf, "%0D%0A").Replace("?", "%3F").Replace("""", "%22").Replace(" ", "%20")
     End Function
 
     ' The ClientSize Mono records as given to a form (no such field under .NET).
