@@ -103,7 +103,7 @@ Public Class Workgroup
                 Dim UserID As Integer
                 Dim uWGrow As DataRow
 
-                UserID = CInt(row.Item("UserID"))
+                UserID = CInt(row.Item("UserID", If(row.RowState = DataRowState.Deleted, DataRowVersion.Original, DataRowVersion.Current)))
                 uWGrow = Me.UserIsinWG(UserID)
                 Dim uRow As DataRow
                 uRow = MyGlobals.User.GetUserInfo(UserID)
