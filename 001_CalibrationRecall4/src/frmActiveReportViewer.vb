@@ -132,9 +132,10 @@ Public Class frmActiveReportViewer
 
     Private Sub EmailAttachment(fn As String)
         ' The file must already exist at fn; both email paths export before calling this.
-        Dim f As New frmSendEmail
-        f.AddAttachment(fn, "Report")
-        f.ShowDialog()
+        Using f As New frmSendEmail
+            f.AddAttachment(fn, "Report")
+            f.ShowDialog()
+        End Using
     End Sub
 
 End Class
