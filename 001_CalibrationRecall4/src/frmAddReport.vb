@@ -62,10 +62,11 @@ Public Class frmAddReport
 
         Try
             DataHelper.ExecuteNonQuery(SQL, parameters.ToArray)
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             MsgBox(ex.Message)
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Finally
-            Me.DialogResult = Windows.Forms.DialogResult.OK
 
             Me.Close()
         End Try
