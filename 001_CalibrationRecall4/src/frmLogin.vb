@@ -163,22 +163,29 @@ Public Class frmLogin
 
                 insertparams.Add(DataHelper.GetParameter("UserName", uname, True))
                 insertparams.Add(DataHelper.GetParameter("GroupID", 1, True))
-                ' The hash is salted with ID 1, while the login hashes with the stored UserID.
-                ' This password only verifies if the inserted row really gets UserID 1.
+                ' The hash is salted with ID 1 first, while the login hashes with the stored UserID.
+                ' If the inserted row gets another UserID, the password is hashed again with that ID below.
                 insertparams.Add(DataHelper.GetParameter("Password", MyGlobals.HashPassword(1, MyGlobals.EncryptString(pword).ToString), True))
 
                 Try
-                    datahelper2.ExecuteInsertQuery(insertSQL, insertparams.ToArray)
+                    uid = datahelper2.ExecuteInsertQuery(insertSQL, insertparams.ToArray)
+                    If uid <> 1 Then
+                        insertparams = New List(Of OleDbParameter)
+                        insertparams.Add(DataHelper.GetParameter("Password", MyGlobals.HashPassword(uid, MyGlobals.EncryptString(pword).ToString), True))
+                        insertparams.Add(DataHelper.GetParameter("UserID", uid, True))
+                        datahelper2.ExecuteNonQuery("UPDATE tblUsers SET [Password] = ? WHERE UserID = ?", insertparams.ToArray)
+                    End If
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    Return
                 End Try
 
-                MyGlobals.GenerateUserXMLSettings(1, _ci.ConnectionString, True)
+                MyGlobals.GenerateUserXMLSettings(uid, _ci.ConnectionString, True)
 
                 My.Settings.CurrentUser = uname
                 My.Settings.LoggedIn = True
                 My.Settings.CurrentUserAccess = "11111111"
-                My.Settings.CurrentUserID = 1
+                My.Settings.CurrentUserID = uid
             Else
                 MessageBoxManager.OK = LanguageSupport.GetText("t000108")
                 MessageBoxManager.Register()
@@ -186,9 +193,9 @@ Public Class frmLogin
                 MessageBoxManager.Unregister()
             End If
         End If
-        ' Every branch ends here, including a wrong password or an empty user name, so the dialog
-        ' always closes as OK. Only My.Settings.LoggedIn being True tells the caller that the
-        ' login succeeded.
+        ' Every branch but a failed first-user insert ends here, including a wrong password or an
+        ' empty user name, so the dialog closes as OK. Only My.Settings.LoggedIn being True tells
+        ' the caller that the login succeeded.
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
