@@ -53,7 +53,6 @@ Public Class frmLogin2
         dr = GetUserRow(sql, username)
         If Not dr Is Nothing Then
           userID = CInt(dr("UserID"))
-          _LoggedUID = CInt(dr("UserID"))
         Else
           userID = 0
         End If
@@ -91,6 +90,7 @@ Public Class frmLogin2
                 My.Settings.LoggedIn = True
                 My.Settings.CurrentUserAccess = access
                 My.Settings.CurrentUserID = userID
+                _LoggedUID = userID
               Else
                 ' Register replaces the OK caption with translated text, and Unregister restores
                 ' it so later message boxes keep their default text.
@@ -131,6 +131,7 @@ Public Class frmLogin2
           dhins.ExecuteInsertQuery(matchPassword, params.ToArray)
         Catch ex As Exception
           MsgBox(ex.Message)
+          Return
         End Try
         GenerateUserXMLSettings(1, _ci.ConnectionString, True)
         My.Settings.CurrentUser = username
@@ -147,7 +148,9 @@ Public Class frmLogin2
       End If
     End If
 
-    Me.DialogResult = System.Windows.Forms.DialogResult.OK
+    If My.Settings.LoggedIn Then
+      Me.DialogResult = System.Windows.Forms.DialogResult.OK
+    End If
 
   End Sub
 
