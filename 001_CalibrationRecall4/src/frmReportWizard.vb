@@ -199,6 +199,7 @@ Public Class frmReportWizard
                     ' instead of frmfilter.
                     frmrinfilter.ClearAllFilters()
             End Select
+            tmp.Dispose()
 
         Else 'Next button ...
             Select Case lstReports.SelectedIndex
@@ -1206,6 +1207,7 @@ NextFilter:
                     Dim frmCert As New frmCertificate
                     frmCert.Toolid = grd_CertificateCalComp.Item(0, selectedrowindex).Value
                     frmCert.ShowDialog()
+                    frmCert.Dispose()
                 Case 3 'Instrument History
                     Dim tmp As frm_rptTest = New frm_rptTest
                     ' History is fetched by gage ID, which is looked up from the tool ID in cell
@@ -1229,6 +1231,7 @@ NextFilter:
                     tmp.Text = rm.GetString("Report_Title3_" + SharedSettings.Value("lang").ToString.Trim)
                     tmp.Viewer1.Document = wk.Document
                     tmp.ShowDialog()
+                    tmp.Dispose()
                     ' Clears the general filter dialog after a history preview as well.
                     frmfilter.ClearAllFilters()
 
@@ -1241,6 +1244,7 @@ NextFilter:
                     tmp1.Text = rm.GetString("Report_Title6_" + SharedSettings.Value("lang").ToString.Trim)
                     tmp1.Viewer1.Document = rpt2.Document
                     tmp1.ShowDialog()
+                    tmp1.Dispose()
 
                 Case Else
 
@@ -1285,6 +1289,7 @@ NextFilter:
             tmp1.Text = rm.GetString("Report_Title8_" + SharedSettings.Value("lang").ToString.Trim)
             tmp1.Viewer1.Document = rpt2.Document
             tmp1.ShowDialog()
+            tmp1.Dispose()
 
         End If
     End Sub
