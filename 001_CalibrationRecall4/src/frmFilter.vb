@@ -59,6 +59,8 @@ Public Class frmFilter
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         If cmbRecordFilters.SelectedItem.ToString.Trim = "" Then
             sMESSAGE = "Please choose a filter from the list to delete before selecting the delete button."
+            MessageBox.Show(sMESSAGE)
+            Exit Sub
         End If
 
         '
