@@ -64,11 +64,12 @@ Public Class frmSendEmail
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim dlg As New OpenFileDialog
-        ' Cancelling the file dialog adds nothing.
-        If dlg.ShowDialog = DialogResult.OK Then
-            AddAttachment(dlg.FileName, IO.Path.GetFileName(dlg.FileName))
-        End If
+        Using dlg As New OpenFileDialog
+            ' Cancelling the file dialog adds nothing.
+            If dlg.ShowDialog = DialogResult.OK Then
+                AddAttachment(dlg.FileName, IO.Path.GetFileName(dlg.FileName))
+            End If
+        End Using
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
