@@ -400,8 +400,7 @@ Public Class frmUpgrade
     'Input   : oldDatabaseRow - Row containing data to insert
     'Output  : Return -1 if insert is successful, 0 otherwise
     Private Function InsertRINs(ByVal oldRINRow As DataRow, ByVal newDBDataHelper As DataHelper) As Integer
-        ' Any exception for a row is caught and ignored. That notice is not copied, and the
-        ' function returns 0.
+        ' Any exception for a row is passed on, so the upgrade ends with an error message.
         Try
             'Query to insert RINS records to new RINS table in the database
             Dim sql As String = "INSERT INTO tblRiskInstruments (RIN, RINToolID, RINPartNo, RINDescription, Assignee, " & _
@@ -435,7 +434,7 @@ Public Class frmUpgrade
             Return newDBDataHelper.ExecuteInsertQuery(sql, params.ToArray())
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -538,8 +537,8 @@ Public Class frmUpgrade
     Private Function InsertUserRecords(ByVal oldUserRow As DataRow, ByVal newDBDataHelper As DataHelper, _
                                 ByVal OldConnectionInfo As ConnectionInfo) As Integer
 
-        ' Any exception in this block is caught and ignored. A failing user is then not inserted,
-        ' the function returns 0, and the loop in UpdateUsers goes on to the next user.
+        ' Any exception in this block is passed on, so a failing user ends the upgrade with an
+        ' error message instead of being left out.
         Try
             'Get group access rights
             Dim oldDBDataHelper As New DataHelper(OldConnectionInfo.ConnectionString)
@@ -614,7 +613,7 @@ Public Class frmUpgrade
 
             Return newDBDataHelper.ExecuteNonQuery(strQry)
         Catch ex As Exception
-
+            Throw
         End Try
 
 
@@ -828,9 +827,8 @@ Public Class frmUpgrade
     'Output  : Return -1 if insert is successful, 0 otherwise
     Private Function InsertGages(ByVal oldGageRow As DataRow, ByVal newDBDataHelper As DataHelper) As Integer
 
-        ' Any exception for a row is caught and ignored. That gage is not copied, the function
-        ' returns 0, and the rest of the table still goes through. Left and General are bracketed
-        ' in the column list so Jet reads them as column names.
+        ' Any exception for a row is passed on, so the upgrade ends with an error message. Left
+        ' and General are bracketed in the column list so Jet reads them as column names.
         Try
 
             'Query to insert gage records to new gages table in the database
@@ -898,8 +896,8 @@ Public Class frmUpgrade
             End If
 
             ' The flag is inverted between the two formats. An old value of -1 (True) is written
-            ' as 0, and any other value, including 0, is written as -1.
-            If oldGageRow("NoCalibrationReq") = -1 Then
+            ' as 0, and any other value, including 0 and null, is written as -1.
+            If Not Convert.IsDBNull(oldGageRow("NoCalibrationReq")) AndAlso oldGageRow("NoCalibrationReq") = -1 Then
                 params.Add(DataHelper.GetParameter("NoCalibrationReq", 0))
             Else
                 params.Add(DataHelper.GetParameter("NoCalibrationReq", -1))
@@ -966,7 +964,7 @@ Public Class frmUpgrade
 
             Return newDBDataHelper.ExecuteInsertQuery(sql, params.ToArray())
         Catch ex As Exception
-
+            Throw
         End Try
     End Function
 
@@ -1016,7 +1014,7 @@ Public Class frmUpgrade
         NewDataHelper = New DataHelper(newDBDataHelper.ConnectionString)
 
         'Query to get Gage ID from recently upgraded database
-        Dim sqlOld As String = String.Format("SELECT * from tblGages WHERE ToolID = '{0}'", oldHistoryRow("ToolID").ToString().Replace("'", ""))
+        Dim sqlOld As String = String.Format("SELECT * from tblGages WHERE ToolID = '{0}'", oldHistoryRow("ToolID").ToString().Replace("'", "''"))
 
         ' The gage is matched by ToolID in the already filled tblGages, and the first matching row
         ' is used. With no match, or an empty GageID, the history row is still inserted with
