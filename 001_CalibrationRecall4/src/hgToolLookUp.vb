@@ -18,7 +18,7 @@ Partial Public Class hgToolLookUp
         _fieldInfo = fi
         _bindingSource = bs
 
-        TextBox1.Enabled = fi.IsReadOnly
+        TextBox1.Enabled = Not fi.IsReadOnly
         TextBox1.BackColor = Color.White
         ' The text box is bound to the field's column, and the field info is stored in Tag.
         TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", bs, fi.ColumnName))
