@@ -12,8 +12,8 @@ Public Class CustomToolTip
         ' bottom-right corner.
         Me.StartPosition = FormStartPosition.Manual
 
-        Dim x As Integer = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
-        Dim y As Integer = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
+        Dim x As Integer = Screen.PrimaryScreen.WorkingArea.Right - Me.Width
+        Dim y As Integer = Screen.PrimaryScreen.WorkingArea.Bottom - Me.Height
         Me.Bounds = New System.Drawing.Rectangle(x, y, Me.Width, Me.Height)
 
         txtToolNotificationTips.BackColor = System.Drawing.Color.FromArgb(247, 254, 207)
