@@ -87,7 +87,7 @@ Public Class MainForm
                 DisplayNotifications()
             End If
         Catch exp As Exception
-            'Let it handle..
+            MsgBox(exp.Message, MsgBoxStyle.Critical, GetText("t000003"))
         End Try
     End Sub
     Private Sub tmrNotification_Tick(sender As Object, e As EventArgs) Handles tmrNotification.Tick
