@@ -19,7 +19,8 @@ Public Class Options
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        If Not IsNumeric(txtCalibrationDays.Text) Then
+        Dim days As Integer
+        If Not Integer.TryParse(txtCalibrationDays.Text, days) Then
             MsgBox(GetText("t002006"), , GetText("t000003"))
 
             Exit Sub
@@ -45,8 +46,8 @@ Public Class Options
         ' Settings change only after every check above has passed, so a rejected entry leaves the
         ' stored values as they were.
         My.Settings.AutoRun = chkRunOnStartup.Checked
-        ' CalibrationDays is an Integer, so the checked text is converted on assignment.
-        My.Settings.CalibrationDays = txtCalibrationDays.Text
+        ' CalibrationDays is an Integer, so the value parsed by the check above is stored.
+        My.Settings.CalibrationDays = days
         My.Settings.DatabasePath = txtDatabasePath.Text
 
         ' Written to disk now rather than left to the auto-save at shutdown.
