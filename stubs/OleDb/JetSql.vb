@@ -22,6 +22,7 @@ Namespace Global.System.Data.OleDb
         Private Const Name As String = "(\[[^\]]*\]|[^\s(),]+)"
         Private ReadOnly Iso As String() = {"yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd", "yyyy-MM-ddTHH:mm:ss", "yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm"}
         Private ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
+        Private ReadOnly MonthFirst As String() = {"M/d/yyyy", "M/d/yyyy H:mm:ss"}
 
         ''' <summary>Declared SQLite type → Jet kind (Nothing when there is none, as for expressions).</summary>
         Friend Function ColumnKind(decl As String) As Kind
@@ -82,10 +83,12 @@ Namespace Global.System.Data.OleDb
             End Try
         End Function
 
-        ''' <summary>ISO text first, then the current culture, then the invariant culture.</summary>
-        Friend Function ParseDate(s As String) As DateTime?
+        ''' <summary>ISO text first, then (in a #date# literal, as Jet reads it) month/day/year, then the
+        ''' current culture, then the invariant culture.</summary>
+        Friend Function ParseDate(s As String, Optional literal As Boolean = False) As DateTime?
             Dim d As DateTime
-            If DateTime.TryParseExact(s.Trim(), Iso, Inv, DateTimeStyles.None, d) OrElse DateTime.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, d) OrElse
+            If DateTime.TryParseExact(s.Trim(), Iso, Inv, DateTimeStyles.None, d) OrElse (literal AndAlso DateTime.TryParseExact(s.Trim(), MonthFirst, Inv, DateTimeStyles.None, d)) OrElse
+               DateTime.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.AllowWhiteSpaces, d) OrElse
                DateTime.TryParse(s, Inv, DateTimeStyles.AllowWhiteSpaces, d) Then Return d
             Return Nothing
         End Function
@@ -146,7 +149,7 @@ Namespace Global.System.Data.OleDb
                     sb.Append(keep("'" & val.ToString().Replace("'", "''") & "'"))
                 ElseIf ch = "#"c Then
                     j = sql.IndexOf("#"c, i + 1)
-                    Dim d = If(j < 0, Nothing, ParseDate(sql.Substring(i + 1, j - i - 1)))
+                    Dim d = If(j < 0, Nothing, ParseDate(sql.Substring(i + 1, j - i - 1), True))
                     If Not d.HasValue Then Throw New OleDbException("Syntax error in date in query expression '" & sql & "'.")
                     sb.Append(keep("'" & IsoText(d.Value) & "'"))
                 ElseIf ch = "["c Then
