@@ -437,7 +437,7 @@ Public Class Reports
     ' The comparison is "<=" against today, so instruments due today are listed alongside earlier
     ' ones. Date.Today.ToString uses the current culture's format and includes a midnight time
     ' part.
-    sQuery = Gage.BuildQueryParameter("CalibrationDue", Date.Today.ToString, sQuery, "<=", "Date")
+    sQuery = Gage.BuildQueryParameter("CalibrationDue", Date.Today.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), sQuery, "<=", "Date")
     ' Applied after the due-date filter, so the list runs from the most overdue instrument to
     ' today.
     sQuery = Gage.AddOrderBy(sQuery, "CalibrationDue ASC")

@@ -606,9 +606,9 @@ Public Class frmReportWizard
                     If filter = "" Then 'calibration due date
                         ' The picker's display text is placed between # marks as a date literal,
                         ' so the picker's custom format decides how the date is read.
-                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     Else
-                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     End If
                 End If
 
@@ -626,9 +626,9 @@ NextFilter:
             If filter = "" Then 'calibration due date
                 ' Strict less-than: an instrument due on the chosen date is not counted as
                 ' overdue.
-                filter = " WHERE CalibrationDue < #" & dtp_insoverdue.Text.Trim & "# "
+                filter = " WHERE CalibrationDue < #" & CDate(dtp_insoverdue.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             Else
-                filter = filter & " and CalibrationDue < #" & dtp_insoverdue.Text.Trim & "# "
+                filter = filter & " and CalibrationDue < #" & CDate(dtp_insoverdue.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             End If
         End If
 
@@ -729,9 +729,9 @@ NextFilter:
                     GoTo NextFilter 'no dates to filter
                 Else
                     If filter = "" Then 'calibration due date
-                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     Else
-                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     End If
                 End If
 
@@ -747,9 +747,9 @@ NextFilter:
             If filter = "" Then 'calibration due date
                 ' BETWEEN includes both ends. Because Next sets start and end to now, the default
                 ' range covers a single day.
-                filter = " WHERE CalibrationDue between #" & dtp_schforecaststart.Text.Trim & "# and #" & dtp_schforecastend.Text.Trim & "# "
+                filter = " WHERE CalibrationDue between #" & CDate(dtp_schforecaststart.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & CDate(dtp_schforecastend.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             Else
-                filter = filter & " and CalibrationDue between #" & dtp_schforecaststart.Text.Trim & "# and #" & dtp_schforecastend.Text.Trim & "# "
+                filter = filter & " and CalibrationDue between #" & CDate(dtp_schforecaststart.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & CDate(dtp_schforecastend.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             End If
         End If
         Return filter
@@ -783,9 +783,9 @@ NextFilter:
         If dtp_insRecallBeforeDt.Text.Trim = "" Then
         Else
             If filter = "" Then 'calibration due date
-                filter = " WHERE CalibrationDue < #" & dtp_insRecallBeforeDt.Text.Trim & "# "
+                filter = " WHERE CalibrationDue < #" & CDate(dtp_insRecallBeforeDt.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             Else
-                filter = filter & " and CalibrationDue < #" & dtp_insRecallBeforeDt.Text.Trim & "# "
+                filter = filter & " and CalibrationDue < #" & CDate(dtp_insRecallBeforeDt.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
             End If
         End If
 
@@ -802,9 +802,9 @@ NextFilter:
                 GoTo EndF
             Else
                 If filter = "" Then 'calibration due date
-                    filter = " WHERE CalibrationDue < #" & dtp_insRecallStatusDueBefore.Text.Trim & "# "
+                    filter = " WHERE CalibrationDue < #" & CDate(dtp_insRecallStatusDueBefore.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                 Else
-                    filter = filter & " and CalibrationDue < #" & dtp_insRecallStatusDueBefore.Text.Trim & "# "
+                    filter = filter & " and CalibrationDue < #" & CDate(dtp_insRecallStatusDueBefore.Value).ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                 End If
             End If
         ElseIf rdb_insRecallStatusCustodian.Checked Then
@@ -916,9 +916,9 @@ EndF:
                     GoTo NextFilter 'no dates to filter
                 Else
                     If filter = "" Then 'calibration due date
-                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = " WHERE CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     Else
-                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Text.Trim & "# and #" & frmfilter.dtpDueTo.Text.Trim & "# "
+                        filter = filter & " and CalibrationDue between #" & frmfilter.dtpDueFrom.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmfilter.dtpDueTo.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                     End If
                 End If
 
@@ -1021,9 +1021,9 @@ NextFilter:
                         GoTo NextFilter 'no dates to filter
                     Else
                         If filter = "" Then
-                            filter = " WHERE Opened between #" & frmrinfilter.dtpStart.Text.Trim & "# and #" & frmrinfilter.dtpEnd.Text.Trim & "# "
+                            filter = " WHERE Opened between #" & frmrinfilter.dtpStart.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmrinfilter.dtpEnd.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                         Else
-                            filter = filter & " and Opened between #" & frmrinfilter.dtpStart.Text.Trim & "# and #" & frmrinfilter.dtpEnd.Text.Trim & "# "
+                            filter = filter & " and Opened between #" & frmrinfilter.dtpStart.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# and #" & frmrinfilter.dtpEnd.Value.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture) & "# "
                         End If
                     End If
                 End If
