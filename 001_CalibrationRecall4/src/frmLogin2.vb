@@ -125,21 +125,28 @@ Public Class frmLogin2
         params = New List(Of OleDb.OleDbParameter)
         params.Add(DataHelper.GetParameter("UserName", username, True))
         params.Add(DataHelper.GetParameter("GroupID", 1, True))
-        ' The new user is hashed with ID 1, the same ID stored as CurrentUserID below.
+        ' The new user is hashed with ID 1 first; if the inserted row gets another UserID, the
+        ' password is hashed again with that ID below.
         params.Add(DataHelper.GetParameter("Password", HashPassword(1, EncryptString(password).ToString), True))
         Try
-          dhins.ExecuteInsertQuery(matchPassword, params.ToArray)
+          userID = dhins.ExecuteInsertQuery(matchPassword, params.ToArray)
+          If userID <> 1 Then
+            params = New List(Of OleDb.OleDbParameter)
+            params.Add(DataHelper.GetParameter("Password", HashPassword(userID, EncryptString(password).ToString), True))
+            params.Add(DataHelper.GetParameter("UserID", userID, True))
+            dhins.ExecuteNonQuery("UPDATE tblUsers SET [Password] = ? WHERE UserID = ?", params.ToArray)
+          End If
         Catch ex As Exception
           MsgBox(ex.Message)
           Return
         End Try
-        GenerateUserXMLSettings(1, _ci.ConnectionString, True)
+        GenerateUserXMLSettings(userID, _ci.ConnectionString, True)
         My.Settings.CurrentUser = username
         My.Settings.LoggedIn = True
         ' Eight one-flags give the first user full access, the same length as the group flags
         ' above.
         My.Settings.CurrentUserAccess = "11111111"
-        My.Settings.CurrentUserID = 1
+        My.Settings.CurrentUserID = userID
       Else
         MessageBoxManager.OK = LanguageSupport.GetText("t000108")
         MessageBoxManager.Register()
