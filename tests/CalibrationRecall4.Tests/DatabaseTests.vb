@@ -78,7 +78,11 @@ Public Class DatabaseTests
                 "INSERT INTO Users VALUES (2, 'carl', 'Clerk', '')",
                 "CREATE TABLE [Access Rights] (UserID INTEGER, GroupID INTEGER, Access TEXT)",
                 "INSERT INTO [Access Rights] VALUES (1, 5, '')",
-                "INSERT INTO [Access Rights] VALUES (2, -1, '01000000')"}
+                "INSERT INTO [Access Rights] VALUES (2, -1, '01000000')",
+                "CREATE TABLE Gages (ToolID TEXT, PartNo TEXT, Description TEXT, Custodian TEXT, CurrentStatus TEXT, WithCustodian INTEGER, InToolControl INTEGER, InCalibration INTEGER, CalibrationStatus TEXT, SpecificDate DATETIME, ScheduleDays TEXT, ScheduleDate DATETIME, NoCalibrationReq INTEGER, CalibrationDue DATETIME, Location TEXT, Notes TEXT, Lab TEXT, Path TEXT)",
+                "INSERT INTO Gages (ToolID, Description) VALUES ('O''Neil-1', 'Caliper')",
+                "CREATE TABLE History (ToolID TEXT, [Date] DATETIME, Event TEXT)",
+                "INSERT INTO History VALUES ('O''Neil-1', '2020-05-01', 'Calibrated')"}
                 Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, conn)
                     cmd.Parameters.AddWithValue("@pw", MyGlobals.DecryptOldPassword("secret", "|#*"))
                     cmd.ExecuteNonQuery()
@@ -112,6 +116,8 @@ Public Class DatabaseTests
         Assert.Equal("Gage No", dh.ExecuteScalar("SELECT FieldLabel FROM tblFields WHERE FieldID = 1"))
         Assert.Equal("10100000", dh.ExecuteScalar("SELECT Access FROM tblGroups INNER JOIN tblUsers ON tblUsers.GroupID = tblGroups.GroupID WHERE UserName = 'bob'"))
         Assert.Equal("01000000", dh.ExecuteScalar("SELECT Access FROM tblGroups WHERE GroupName = 'carl'"))
+        ' A gage with no NoCalibrationReq, and a Tool ID with an apostrophe, keep their history.
+        Assert.Equal("Calibrated", dh.ExecuteScalar("SELECT Event FROM tblHistory INNER JOIN tblGages ON tblHistory.GageID = tblGages.GageID WHERE ToolID = 'O''Neil-1'"))
 
         Using main = OpenMain(upgraded, "bob", "secret")
             Assert.True(Authentication.IsAuthenticated())

@@ -264,6 +264,11 @@ Public Class GageTests
             v.btnListView.PerformClick()
             v.btnNew.PerformClick()
             Assert.Equal(3, frmMain.ViewType)
+            ' The Tool ID offered next counts on from the last one, nines carrying into a new digit.
+            Field(p, "ToolID").Text = "99"
+            p.SaveToolStripButton.PerformClick()
+            v.btnNew.PerformClick()
+            Assert.Equal("100", Field(p, "ToolID").Text)
         End Using
     End Sub
 

@@ -236,8 +236,18 @@ Public Class MaintenanceTests
         query.UpdateQueryItem(0, 0, "Torque", CustomQuery.OperatorTypes.NumLessEquals, "lots")
         query.UpdateQueryItem(0, 0, "Gone", CustomQuery.OperatorTypes.StringEquals, "x")
         query.UpdateQueryItem(0, 0, "Notes", CustomQuery.OperatorTypes.StringIsBlank, "")
-        Dim fields = {"Description", "Torque", "Notes"}.ToDictionary(Function(n) n, Function(n) New FieldInfo(ViewDataBase.ViewTypes.Gage, False, 0, n, n, False, True))
-        Assert.Equal(" WHERE Description LIKE ""%5 """"off""""%""  AND Torque > 150.5  AND Notes IS NULL", New CustomQuery(db, query.QueryID).GetWhereClause(fields))
+        ' A date typed in a day-first culture goes into the literal month first, as Jet reads it;
+        ' a stored date that is no date is left out, as a number that is no number is.
+        query.UpdateQueryItem(0, 0, "CalibrationDue", CustomQuery.OperatorTypes.DateGreater, "02/01/2027")
+        query.UpdateQueryItem(0, 0, "CalibrationDue", CustomQuery.OperatorTypes.DateLess, "soon")
+        Dim fields = {"Description", "Torque", "Notes", "CalibrationDue"}.ToDictionary(Function(n) n, Function(n) New FieldInfo(ViewDataBase.ViewTypes.Gage, False, 0, n, n, False, True))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-FR")
+        Try
+            Assert.Equal(" WHERE Description LIKE ""%5 """"off""""%""  AND Torque > 150.5  AND Notes IS NULL AND CalibrationDue >= #01/02/2027# ", New CustomQuery(db, query.QueryID).GetWhereClause(fields))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
