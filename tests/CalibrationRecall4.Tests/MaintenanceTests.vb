@@ -275,6 +275,9 @@ Public Class MaintenanceTests
             Assert.Equal("DueDate1", main.Gage.AddCustomField("Due-Date", Customization.FieldType.Text))
             Assert.Equal("Column", main.Gage.AddCustomField("#@", Customization.FieldType.Memo))
             Assert.Equal("date1", main.Gage.AddCustomField("date", Customization.FieldType.Numeric))
+            ' A built-in column, and a field's name in other letter case, are taken too.
+            Assert.Equal("GageID1", main.Gage.AddCustomField("Gage ID", Customization.FieldType.Text))
+            Assert.Equal("notes1", main.Gage.AddCustomField("notes", Customization.FieldType.Text))
             Assert.Equal("Due-Date", main.Gage.GetAllFields()("DueDate1").FieldLabel)
             Assert.True(main.Gage.GetAllFields().ContainsKey("date1"))
         End Using
