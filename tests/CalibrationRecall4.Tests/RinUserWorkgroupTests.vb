@@ -406,6 +406,7 @@ Public Class RinUserWorkgroupTests
         Dim db = NewDatabase()
         Using main = ShowMain(db)
             Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Inspectors', '10100000' || substr(replace(printf('%255s', ''), ' ', '0'), 1, 247))")
+            Exec(db, "INSERT INTO tblGroups (GroupName, Access) VALUES ('Upgraded', '10100000')")
             main.SetView(ViewDataBase.ViewTypes.Workgroup)
             Dim bs = main.WorkgroupView1.ParentBindingSource
             bs.Position = bs.Find("GroupName", "Inspectors")
@@ -418,6 +419,12 @@ Public Class RinUserWorkgroupTests
             Assert.True(access.chkUsersandWG.Checked AndAlso Not access.chkUsersandWG.Enabled)
             access.SaveToolStripButton.PerformClick()
             Assert.Equal(New String("1"c, 255), Query(db, "SELECT Access FROM tblGroups WHERE GroupName = 'Inspectors'").Rows(0)(0))
+
+            ' The eight rights an upgrade copies from an older database are set as well.
+            bs.Position = bs.Find("GroupName", "Upgraded")
+            Click(access.chkAEDInsHistory)
+            access.SaveToolStripButton.PerformClick()
+            Assert.Equal("1011" & New String("0"c, 251), Query(db, "SELECT Access FROM tblGroups WHERE GroupName = 'Upgraded'").Rows(0)(0))
         End Using
     End Sub
 
