@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Installs what the programs need on a Debian machine: Mono, Xvfb, SQLite, the word list, an SMTP
-# server for the mail tests, pdftotext for the report tests, chmcmd (fp-utils) that builds the help
+# server for the mail tests with openssl for its certificate, pdftotext for the report tests, chmcmd (fp-utils) that builds the help
 # file and a CHM viewer (xchm) for the desktop's opener, Liberation Sans for the fonts the forms
 # name, a system tray (trayer) and xdotool with which the notifier test clicks its tray menu, and
 # under CommonApplicationData (/usr/share under Mono) the spell-check dictionary folder at the path
@@ -9,7 +9,7 @@ set -e
 cd "$(dirname "$0")"
 export DEBIAN_FRONTEND=noninteractive
 apt-get update
-apt-get install -y mono-complete libmono-sqlite4.0-cil xvfb xauth sqlite3 wamerican python3-aiosmtpd xdg-utils poppler-utils fp-utils xchm fonts-liberation trayer xdotool
+apt-get install -y mono-complete libmono-sqlite4.0-cil xvfb xauth sqlite3 wamerican python3-aiosmtpd openssl xdg-utils poppler-utils fp-utils xchm fonts-liberation trayer xdotool
 dict_dir=/usr/share/$(grep -o 'dataFolder & "\\[^"]*Dictionary"' 001_CalibrationRecall4/src/LanguageSupport.vb | sed 's/.*"\\\(.*\)"/\1/; s|\\|/|g')
 mkdir -p "$dict_dir"
 cp /usr/share/dict/american-english "$dict_dir/en-US.dic"

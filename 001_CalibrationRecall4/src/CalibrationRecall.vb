@@ -14,7 +14,7 @@ Public Class Rin
 
 	End Function
 	Public Function GetCurrentRinTbl(ByVal RinNumber As String) As DataTable
-		Dim query As String = String.Format("SELECT *,FORMAT(Opened, 'MM/DD/YYYY') AS Opened,FORMAT(Closed, 'MM/DD/YYYY') AS Closed " & _
+		Dim query As String = String.Format("SELECT *,FORMAT(tblRiskInstruments.Opened, 'MM/DD/YYYY') AS Opened,FORMAT(tblRiskInstruments.Closed, 'MM/DD/YYYY') AS Closed " & _
 			   "FROM tblRiskInstruments " & _
 			   "WHERE RIN = '{0}'", HandleApostropheValues(RinNumber))
 		Return DataHelper.ExecuteDatatable(query)
@@ -95,7 +95,7 @@ Public Class Rin
 
 	End Function
 	Public Function GetAllSelectRins(whr As String) As DataTable
-		Dim query As String = String.Format("SELECT *,FORMAT(Opened, 'MM/DD/YYYY') AS Opened,FORMAT(Closed, 'MM/DD/YYYY') AS Closed " & _
+		Dim query As String = String.Format("SELECT *,FORMAT(tblRiskInstruments.Opened, 'MM/DD/YYYY') AS Opened,FORMAT(tblRiskInstruments.Closed, 'MM/DD/YYYY') AS Closed " & _
 											"FROM tblRiskInstruments " & whr)
 		Return DataHelper.ExecuteDatatable(query)
 
@@ -716,6 +716,7 @@ Public Class Utility
 		message.[To].Add([to])
 		message.Subject = strSub
 		message.Body = strBody
+		emailclient.EnableSsl = True
 		emailclient.Credentials = New System.Net.NetworkCredential(strUname, strPwd)
 		emailclient.Send(message)
 		Return True
@@ -735,7 +736,7 @@ Public Class Utility
 		message.[To].Add([to])
 		message.Subject = strSub
 		message.Body = strBody
-		emailclient.EnableSsl = False
+		emailclient.EnableSsl = True
 		emailclient.UseDefaultCredentials = False
 		emailclient.Credentials = New System.Net.NetworkCredential(strUname, strPwd)
 		emailclient.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network

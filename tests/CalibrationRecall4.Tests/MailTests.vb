@@ -220,8 +220,9 @@ Public Class MailTests
     End Class
 
     ''' <summary>
-    ''' An SMTP server on 127.0.0.1 (aiosmtpd) that asks for a login as User and keeps each message
-    ''' as a text file (sender, recipients, subject, then the text), its attachments beside it.
+    ''' An SMTP server on 127.0.0.1 (aiosmtpd) that asks for a login as User, taken only after
+    ''' STARTTLS with a certificate of its own that this process trusts, and keeps each message as a
+    ''' text file (sender, recipients, subject, then the text), its attachments beside it.
     ''' </summary>
     Private Class SmtpServer
         Implements IDisposable
@@ -231,8 +232,11 @@ Public Class MailTests
         Private ReadOnly Python As Process
 
         Private Const Script As String = "
-import sys, os, threading, email, email.policy
+import sys, os, ssl, threading, email, email.policy
 sys.stderr = open(os.devnull, 'w')
+tls = ssl.create_default_context(ssl.Purpose.CLIENT_AUTH)
+tls.load_cert_chain(os.path.join(sys.argv[1], 'cert.pem'), os.path.join(sys.argv[1], 'key.pem'))
+tls.set_ciphers('DEFAULT:@SECLEVEL=0')  # Mono's TLS offers older signature algorithms
 from aiosmtpd.controller import Controller
 from aiosmtpd.smtp import AuthResult
 folder, port, login = sys.argv[1], int(sys.argv[2]), (sys.argv[3].encode(), sys.argv[4].encode())
@@ -254,13 +258,19 @@ class Handler:
             f.write('\n'.join([envelope.mail_from, ','.join(envelope.rcpt_tos), str(msg['Subject']), body.get_content() if body else '']))
         return '250 OK'
 auth = lambda server, session, envelope, mechanism, data: AuthResult(success=(data.login, data.password) == login)
-Controller(Handler(), hostname='127.0.0.1', port=port, authenticator=auth, auth_required=True, auth_require_tls=False).start()
+Controller(Handler(), hostname='127.0.0.1', port=port, authenticator=auth, auth_required=True, auth_require_tls=True, require_starttls=True, tls_context=tls).start()
 print('ready', flush=True)
 threading.Event().wait()
 "
 
         Public Sub New()
             Directory.CreateDirectory(Folder)
+            Using openssl = Process.Start(New ProcessStartInfo("openssl", "req -x509 -newkey rsa:2048 -nodes -days 1 -subj /CN=127.0.0.1 -keyout key.pem -out cert.pem") With {.UseShellExecute = False, .WorkingDirectory = Folder, .RedirectStandardError = True})
+                openssl.StandardError.ReadToEnd()
+                openssl.WaitForExit()
+            End Using
+            Dim certificate = New Security.Cryptography.X509Certificates.X509Certificate2(Path.Combine(Folder, "cert.pem")).GetCertHashString()
+            Net.ServicePointManager.ServerCertificateValidationCallback = Function(sender, cert, chain, errors) cert IsNot Nothing AndAlso cert.GetCertHashString() = certificate
             Dim file = Path.Combine(Folder, "smtpserver.py")
             IO.File.WriteAllText(file, Script)
             ' Debian's python3, which python3-aiosmtpd serves.
@@ -278,6 +288,7 @@ threading.Event().wait()
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            Net.ServicePointManager.ServerCertificateValidationCallback = Nothing
             If Not Python.HasExited Then Python.Kill()
             Python.WaitForExit()
         End Sub
