@@ -61,6 +61,17 @@ Public Class DatabaseTests
         Dim old = OldDatabase()
         Assert.True(CreateDB.IsCalibrationRecall3DB(old))
         Assert.False(CreateDB.IsCalibrationRecall4DB(old))
+        ' One made in French takes its texts, apostrophes and all, to the last one.
+        MyGlobals.UpdateLangauge("fr-FR")
+        Try
+            Dim french = IO.Path.Combine(IO.Path.GetDirectoryName(db), "french.mdb")
+            Assert.True(CreateDB.CreateDatabase(french))
+            Dim dh As New DataHelper(french)
+            Assert.Equal(LanguageSupport.GetText("t001027"), dh.ExecuteScalar("SELECT FieldLabel FROM tblFields WHERE FieldID = 27"))
+            Assert.Equal(LanguageSupport.GetText("t000255"), dh.ExecuteScalar("SELECT FormNumber09 FROM tblSettings"))
+        Finally
+            MyGlobals.UpdateLangauge("en-US")
+        End Try
     End Sub
 
     ''' <summary>An older (3.5) database: settings, two groups, two users with their rights.</summary>
