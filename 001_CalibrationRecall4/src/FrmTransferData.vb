@@ -41,6 +41,8 @@ Public Class FrmTransferData
             End If
 
         Catch ex As Exception
+            WriteTextFileforException(ex.Message)
+            MessageBox.Show(ex.Message.ToString(), "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Finally
             conn.Close()
         End Try
@@ -61,8 +63,14 @@ Public Class FrmTransferData
         If (Not (myStream) Is Nothing) Then
             myStream.Close()
         End If
-        ' txtFile is set above because GetTable builds its connection from it.
-        GetTable()
+        ' txtFile is set above because GetTable builds its connection from it. A file that is no
+        ' database is reported and leaves the list empty.
+        Try
+            GetTable()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message.ToString(), "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End Try
         chkAll.Enabled = True
     End Sub
     Public Sub GetTable()
@@ -111,6 +119,8 @@ Public Class FrmTransferData
         Button1.Enabled = True
         Dim DT As New DataTable
         Dim Strselquery As String = ""
+        ' Clearing the list (Reset, another file) leaves no item selected.
+        If chklstTable.SelectedItem Is Nothing Then Exit Sub
         conn = New OleDbConnection(SetConnection())
         conn.Open()
         ' These column lists must stay in step with AllSelectTableData, or the preview will show
@@ -137,7 +147,12 @@ Public Class FrmTransferData
             cmdSel.CommandType = CommandType.Text
             Dim daGrid As OleDbDataAdapter
             daGrid = New OleDbDataAdapter(cmdSel)
-            daGrid.Fill(DT)
+            ' A table without the expected columns is reported, and the connection still closed.
+            Try
+                daGrid.Fill(DT)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message.ToString(), "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End Try
             ' An empty result leaves the previous table's rows in the grid.
             If DT.Rows.Count > 0 Then
                 DataGridView1.DataSource = DT
@@ -279,8 +294,9 @@ Public Class FrmTransferData
                     connprj.Close()
                 End If
             Next
-            ' Shown once per table, after all of its rows are written.
-            MessageBox.Show("Data Transfered Successfully !", "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Shown once per table, after all of its rows are written; a table with no insert here
+            ' (Gages, Risk Instruments) is not copied, and not reported as copied.
+            If InsQuery <> "" Then MessageBox.Show("Data Transfered Successfully !", "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch ex As Exception
             ' The log line names the table, but the dialog shows only the message.
             AllExceptionMessage = ex.Message + " in table [" + AllInrtablename + "]".ToString
@@ -290,8 +306,8 @@ Public Class FrmTransferData
     End Sub
     Private Sub WriteTextFileforException(ByVal strException As String)
         ' Opened in append mode, so earlier entries are kept. Each line is stamped with the local
-        ' time.
-        Dim Exglogfile As New IO.StreamWriter("C:\ExceptionLog.txt", True)
+        ' time. The user's temp folder, as a user may not write to the drive's root.
+        Dim Exglogfile As New IO.StreamWriter(IO.Path.Combine(IO.Path.GetTempPath(), "ExceptionLog.txt"), True)
         Exglogfile.WriteLine(strException & "  " & Now)
         Exglogfile.Close()
     End Sub
