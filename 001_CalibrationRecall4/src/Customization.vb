@@ -47,10 +47,9 @@ Public Class Customization
 
     Friend Shared Function GetColumnType(fType As FieldType) As String
         'Function gets the DB column type given the FieldType enum
-        Dim types As String() = New String(4) {"Text", "DateTime", "Text", "Number", "Memo"}
-        ' The array is indexed by enum value, so only Text through Memo (0 to 4) have a column
-        ' type. ComboBox is stored as Text and Numeric as Number. Any higher value throws
-        ' IndexOutOfRangeException.
+        Dim types As String() = New String(9) {"Text", "DateTime", "Text", "Number", "Memo", "Text", "Text", "Text", "Text", "Text"}
+        ' The array is indexed by enum value. ComboBox is stored as Text and Numeric as Number; the
+        ' lookup and custom combo types (5 to 9) bind their text, and are stored as Text.
         Return types(fType)
     End Function
 

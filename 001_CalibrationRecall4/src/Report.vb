@@ -19,13 +19,15 @@ Public Class Report
             Case BuiltInQueries.all
             Case BuiltInQueries.WithCustodian
             Case BuiltInQueries.CalibratonDueInDays
+                ' The built-in queries take their value from the first parameter group.
+                days = params(0).Parameter
                 sql = sql & String.Format("WHERE CalibrationDue < (Now()+{0})", days)
             Case BuiltInQueries.CurrentStatus
-                sql = sql & String.Format("WHERE CurrentStatus = {0}", params)
+                sql = sql & String.Format("WHERE CurrentStatus = {0}", params(0).Parameter)
             Case BuiltInQueries.CalibrationReq
-                sql = sql & String.Format("WHERE NoCalibrationReq = {0}", params)
+                sql = sql & String.Format("WHERE NoCalibrationReq = {0}", params(0).Parameter)
             Case BuiltInQueries.SelectedGage
-                sql = sql & String.Format("WHERE GageID = {0}", params)
+                sql = sql & String.Format("WHERE GageID = {0}", params(0).Parameter)
             Case Else
                 sql = sql & Me.GetQueryWhereClause(queryID)
         End Select

@@ -843,6 +843,7 @@ Public Partial Class ViewBase
                     Next
                 End With
             Catch ex As Exception
+                MsgBox(ex.Message)
             End Try
             ' Runs after the XML layout, so widths, positions and sort from My.Settings override
             ' the XML values for every column they cover.
@@ -1099,8 +1100,8 @@ Public Partial Class ViewBase
             Try
                 ' The resource key is the trimmed title with spaces turned into underscores, then
                 ' "_" and the trimmed lang setting. For example, "Gage History" becomes
-                ' "Gage_History_" plus that setting.
-                caption = rm.GetString(val("ReportTitle").ToString.Trim.Replace(" ", "_") + "_" + SharedSettings.Value("lang").ToString.Trim)
+                ' "Gage_History_" plus that setting. A title with no entry keeps its own text.
+                caption = If(rm.GetString(val("ReportTitle").ToString.Trim.Replace(" ", "_") + "_" + SharedSettings.Value("lang").ToString.Trim), caption)
             Catch ex As Exception
             End Try
 

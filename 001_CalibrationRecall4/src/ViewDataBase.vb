@@ -450,7 +450,9 @@ Public MustInherit Class ViewDataBase
                 If Not IsNothing(row) Then
                     Select Case row.RowState
                         Case DataRowState.Added
-                            Insert(row)
+                            ' A failed insert has shown its message and returns 0: the row stays
+                            ' unsaved.
+                            If Insert(row) = 0 Then Return False
                             row.AcceptChanges()
                         Case DataRowState.Deleted
                             bRefreshRinView = True

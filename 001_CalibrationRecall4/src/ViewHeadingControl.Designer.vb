@@ -23,7 +23,7 @@ Partial Class ViewHeadingControl
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ViewHeadingControl))
-        Me.HeaderPanel1 = New CalibrationRecall4.ViewHeadingControl
+        Me.HeaderPanel1 = New CalibrationRecall4.HeaderPanel
         Me.SuspendLayout()
         '
         'HeaderPanel1
@@ -48,5 +48,5 @@ Partial Class ViewHeadingControl
 
     End Sub
 
-    Friend WithEvents HeaderPanel1 As ViewHeadingControl
+    Friend WithEvents HeaderPanel1 As HeaderPanel
 End Class

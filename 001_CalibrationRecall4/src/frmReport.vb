@@ -29,6 +29,8 @@ Public Class frmReport
         ' Reset clears the previous definition and data sources, so repeated calls do not pile up
         ' sources on the viewer.
         Me.ReportViewer1.Reset()
+        ' Reset made a new LocalReport: the subreports of this one get their data from the callback.
+        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, subReportCallback
         With Me.ReportViewer1.LocalReport
             .ReportEmbeddedResource = resourceName
 
@@ -55,6 +57,7 @@ Public Class frmReport
                                 ByVal reportPath As String)
 
         Me.ReportViewer1.Reset()
+        AddHandler Me.ReportViewer1.LocalReport.SubreportProcessing, subReportCallback
         With Me.ReportViewer1.LocalReport
             .ReportPath = reportPath
 
