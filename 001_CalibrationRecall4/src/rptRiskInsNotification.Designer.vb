@@ -37,7 +37,7 @@ Partial Public Class rptRiskInsNotification
         'lblTitle
         '
         Me.lblTitle.Name = "lblTitle"
-        Me.lblTitle.Tag = "t001212"
+        Me.lblTitle.Tag = "t000244"
         Me.lblTitle.Text = "Risk Instrument Notification"
         Me.lblTitle.Left = 0.1!
         Me.lblTitle.Top = 0.1!

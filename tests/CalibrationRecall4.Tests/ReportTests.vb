@@ -192,6 +192,26 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub WizardPreviewsTheRiskInstrumentNotificationDoubleClicked()
+        Using main = ShowMain(ReportDatabase())
+            Dim shown As List(Of String()) = Nothing
+            OnDialog(Of frmReportWizard)(Sub(w)
+                                             w.lstReports.SelectedIndex = 8
+                                             w.btnNext.PerformClick()
+                                             OnDialog(Of frm_rptTest)(Sub(t)
+                                                                          shown = Cells(t.Viewer1.Document.Pages.SelectMany(Function(p) p.Lines))
+                                                                          t.Close()
+                                                                      End Sub)
+                                             GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.grd_RiskInsNotification, {EventArgs.Empty})
+                                             w.Close()
+                                         End Sub)
+            main.ActiveReportToolStripMenuItem.PerformClick()
+            Assert.Equal(LanguageSupport.GetText("t000244"), shown(0)(0))
+            Assert.Equal({"RIN", "R-1"}, Row(shown, "RIN"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WizardRecallStatusFiltersOnTheChoiceMadeLast()
         Using main = ShowMain(ReportDatabase())
             Dim shown As List(Of String()) = Nothing
